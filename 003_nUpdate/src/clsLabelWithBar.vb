@@ -1,0 +1,3 @@
+Partial Class clsLabelWithBar
+
+End Class
