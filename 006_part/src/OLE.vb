@@ -58,3 +58,10 @@ End Structure
 End Enum
 
 #End Region
+
+''' <summary>
+''' Standard clipboard formats (FORMATETC.cfFormat).
+''' </summary>
+<System.Runtime.InteropServices.ComVisible(False)> Public Enum CLIPFORMAT As Short
+  CF_BITMAP = 2
+End Enum

@@ -28,22 +28,20 @@ Imports System.Runtime.InteropServices.ComTypes
         ''' Returns the bitmap whatever format is asked for. Before any successful SetImage, this is
         ''' the blank 16x16 bitmap.
         ''' </summary>
-        Public Function GetData(ByRef pFormatetc As FORMATETC, ByRef pMedium As STGMEDIUM) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.GetData
+        Public Sub GetData(ByRef pFormatetc As FORMATETC, ByRef pMedium As System.Runtime.InteropServices.ComTypes.STGMEDIUM) Implements System.Runtime.InteropServices.ComTypes.IDataObject.GetData
             ' GetHbitmap creates a new GDI handle on every call. Because pUnkForRelease is zero,
             ' the receiver owns the handle and frees it when it releases the medium.
             Dim backingfiledata As IntPtr = mBitmap.GetHbitmap
             pMedium.tymed = TYMED.TYMED_GDI
             pMedium.unionmember = backingfiledata
-            pMedium.pUnkForRelease = IntPtr.Zero
-            Return S_OK
-        End Function
+            pMedium.pUnkForRelease = Nothing
+        End Sub
 
         ' Implementation of the GetDataHere method of IDataObject interface.
-        Public Function GetDataHere(ByRef pFormatetc As FORMATETC, ByRef pMedium As STGMEDIUM) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.GetDataHere
+        Public Sub GetDataHere(ByRef pFormatetc As FORMATETC, ByRef pMedium As System.Runtime.InteropServices.ComTypes.STGMEDIUM) Implements System.Runtime.InteropServices.ComTypes.IDataObject.GetDataHere
             Trace.WriteLine("GetDataHere")
-            pMedium = New STGMEDIUM
-            Return E_NOTIMPL
-        End Function
+            pMedium = New System.Runtime.InteropServices.ComTypes.STGMEDIUM
+        End Sub
 
         Public Function QueryGetData(ByRef pFormatetc As FORMATETC) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.QueryGetData
             Trace.WriteLine("QueryGetData")
@@ -57,29 +55,27 @@ Imports System.Runtime.InteropServices.ComTypes
         End Function
 
         ' Implementation of the SetData method of IDataObject interface.
-        Public Function SetData(ByRef pFormatetc As FORMATETC, ByRef pMedium As STGMEDIUM, ByVal fRelease As Boolean) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.SetData
+        Public Sub SetData(ByRef pFormatetc As FORMATETC, ByRef pMedium As System.Runtime.InteropServices.ComTypes.STGMEDIUM, ByVal fRelease As Boolean) Implements System.Runtime.InteropServices.ComTypes.IDataObject.SetData
             Trace.WriteLine("SetData")
-            Return S_OK
-        End Function
+        End Sub
 
         ' Implementation of the EnumFormatEtc method of IDataObject interface.
-        Public Function EnumFormatEtc(ByVal dwDirection As Integer, ByVal penum As IEnumFORMATETC) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.EnumFormatEtc
+        Public Function EnumFormatEtc(ByVal dwDirection As DATADIR) As IEnumFORMATETC Implements System.Runtime.InteropServices.ComTypes.IDataObject.EnumFormatEtc
             Trace.WriteLine("EnumFormatEtc")
-            Return S_OK
+            Return Nothing
         End Function
 
         ' Implementation of the DAdvise method of IDataObject interface.
-        Public Function DAdvise(ByRef pFormatetc As FORMATETC, ByVal advf As Integer, ByVal pAdvSink As IAdviseSink, ByRef pdwConnection As Integer) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.DAdvise
+        Public Function DAdvise(ByRef pFormatetc As FORMATETC, ByVal advf As ADVF, ByVal pAdvSink As IAdviseSink, ByRef pdwConnection As Integer) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.DAdvise
             Trace.WriteLine("DAdvise")
             pdwConnection = 0
             Return E_NOTIMPL
         End Function
 
         ' Implementation of the DUnadvise method of IDataObject interface.
-        Public Function DUnadvise(ByVal dwConnection As Integer) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.DUnadvise
+        Public Sub DUnadvise(ByVal dwConnection As Integer) Implements System.Runtime.InteropServices.ComTypes.IDataObject.DUnadvise
             Trace.WriteLine("DUnadvise")
-            Return E_NOTIMPL
-        End Function
+        End Sub
 
         ' Implementation of the EnumDAdvise method of IDataObject interface.
         Public Function EnumDAdvise(ByRef ppenumAdvise As System.Runtime.InteropServices.ComTypes.IEnumSTATDATA) As Integer Implements System.Runtime.InteropServices.ComTypes.IDataObject.EnumDAdvise
