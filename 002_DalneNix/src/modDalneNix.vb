@@ -56,6 +56,72 @@ Module modDalneNix
     Public Area As Integer
     Public imgRect As Rectangle
     Public SendMessageReturn As String
+    Public Sub Main()
+        DalnenixConfig.ProgramRunPath = Application.StartupPath
+        IO.Directory.CreateDirectory(DalnenixConfig.ProgramRunPath & "\Data")
+        If SetupFileRead() = False Then DalnenixConfig.DataPath = "%Run%\Data"
+        DalnenixConfig.ProgramRunPath = Application.StartupPath
+        If DalnenixConfig.ProgramTempPath = "" Then DalnenixConfig.ProgramTempPath = IO.Path.GetTempPath()
+        If Not DalnenixConfig.ProgramTempPath.EndsWith("\") Then DalnenixConfig.ProgramTempPath &= "\"
+        DalnenixConfig.ProgramLanguagePath = DalnenixConfig.ProgramRunPath & "\Language"
+        If DalnenixConfig.LanguageFile = "" Then DalnenixConfig.LanguageFile = "Korean.xml"
+        setLanguage()
+
+        If DalnenixRunning() Then
+            Select Case DalnenixConfig.DuplicateRun
+                Case 1 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "NewNote")
+                Case 2 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "Show")
+                Case 3 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "OpenClose")
+                Case Else : MsgBox(gtLanguage.ConfigForm.labDuplicateRun, MsgBoxStyle.Information)
+            End Select
+            End
+        End If
+
+        StartRead()
+        ScreenX1 = Screen.PrimaryScreen.WorkingArea.Left
+        ScreenY1 = Screen.PrimaryScreen.WorkingArea.Top
+        ScreenX2 = Screen.PrimaryScreen.WorkingArea.Right
+        ScreenY2 = Screen.PrimaryScreen.WorkingArea.Bottom
+        frmStart.labDisplayCnt.Text = Screen.AllScreens.Length & " Display"
+        frmStart.labVersion.Text = Application.ProductVersion
+        If DalnenixConfig.SoundEffect Then setSount()
+        setMessageServer()
+        ServerFile = New BCServerManager(7611)
+        If DalnenixConfig.ReceiveServerRun Then ServerFile.StartManager()
+        Try
+            PluginRead()
+        Catch ex As Exception
+        End Try
+        NoteReads(False)
+        ShowNoteList(False)
+        For Each Note As modNote.NoteType In NoteList
+            If Note.State > 0 And Note.AutoHidden Then NoteAutoHidden = True
+        Next
+        wKeyboardHook.InstallHook()
+        If NoteAutoHidden Then wMouseHook.InstallHook()
+        frmStart.timLanguage.Start()
+        frmStart.Timer.Start()
+        frmStart.timSchedule.Start()
+        If DalnenixConfig.AutoUpdate Then
+            Dim t As New Threading.Thread(AddressOf frmStart.setDalneNixUpdate)
+            t.IsBackground = True
+            t.Start()
+        End If
+        ProgramRun = True
+    End Sub
+    ''' <summary>
+    ''' True when a client already listens on the message port 7610 of this machine.
+    ''' </summary>
+    Public Function DalnenixRunning() As Boolean
+        Try
+            Using Client As New TcpClient
+                Client.Connect("127.0.0.1", 7610)
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
     Public Function DBOn(ByVal ConnectCount As Integer) As Boolean
         SqlConnectString = "Server=memo-db.example;uid=<db-user>;pwd=<db-password>;Database=DalneNix"
         If DBConnect("mssql", ConnectCount) = False Then
