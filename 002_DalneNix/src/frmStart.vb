@@ -501,7 +501,7 @@ Public Class frmStart
             End Try
         End If
 
-        UpdateServer = "http://updates.example/update.xml"
+        UpdateServer = DalnenixConfig.UpdateServer
         Try
             Dim downXMLFile As XmlDocument = New System.Xml.XmlDocument
             downXMLFile.XmlResolver = Nothing

@@ -35,6 +35,9 @@ Module modConfig
         Public DuplicateRun As Integer 'BCsetup 0 - Multi Run  1현재 실행된 Object activate 3 계속 실행 
         Public Language As String 'System Language ko Korea, ja Japan 
         Public LanguageFile As String 'Language의 File Name
+        Public UpdateServer As String 'update.xml address
+        Public DatabaseType As String 'modDB provider (mssql, oledb, odbc)
+        Public DatabaseConnectString As String
 
         ' Config
         Public UserName As String
@@ -142,6 +145,10 @@ Module modConfig
         XMLInnerText(xNode, xDoc, "DuplicateRun", DalnenixConfig.DuplicateRun)
         XMLInnerText(xNode, xDoc, "Language", DalnenixConfig.Language)
         XMLInnerText(xNode, xDoc, "LanguageFile", DalnenixConfig.LanguageFile)
+        XMLInnerText(xNode, xDoc, "DownloadPath", DalnenixConfig.DownloadPath)
+        XMLInnerText(xNode, xDoc, "UpdateServer", DalnenixConfig.UpdateServer)
+        XMLInnerText(xNode, xDoc, "DatabaseType", DalnenixConfig.DatabaseType)
+        XMLInnerText(xNode, xDoc, "DatabaseConnectString", DalnenixConfig.DatabaseConnectString)
         SetupToXML = xDoc
     End Function
 
@@ -275,6 +282,10 @@ Module modConfig
         DalnenixConfig.DuplicateRun = getInteger(FindNodeInnerText(xNodeList, "DuplicateRun", ""))
         DalnenixConfig.Language = FindNodeInnerText(xNodeList, "Language", "")
         DalnenixConfig.LanguageFile = FindNodeInnerText(xNodeList, "LanguageFile", "")
+        DalnenixConfig.DownloadPath = FindNodeInnerText(xNodeList, "DownloadPath", "")
+        DalnenixConfig.UpdateServer = FindNodeInnerText(xNodeList, "UpdateServer", "")
+        DalnenixConfig.DatabaseType = FindNodeInnerText(xNodeList, "DatabaseType", "")
+        DalnenixConfig.DatabaseConnectString = FindNodeInnerText(xNodeList, "DatabaseConnectString", "")
     End Sub
 
     Public Sub XMLToConfig(ByVal xDoc As XmlDocument)
@@ -382,7 +393,6 @@ Module modConfig
         DalnenixConfig.NoteAutoTextColors = FindNodeInnerText(xNodeList, "NoteAutoTextColors", "")
         DalnenixConfig.NoteAutoSubjectColors = FindNodeInnerText(xNodeList, "NoteAutoSubjectColors", "")
         DalnenixConfig.NoteAutoColorApplyType = getInteger(FindNodeInnerText(xNodeList, "NoteAutoColorApplyType", ""))
-        DalnenixConfig.DownloadPath = "C:\Temp"
     End Sub
     '********************************************************************************
     Public Function SetupFileRead() As Boolean

@@ -63,6 +63,8 @@ Module modDalneNix
         DalnenixConfig.ProgramRunPath = Application.StartupPath
         If DalnenixConfig.ProgramTempPath = "" Then DalnenixConfig.ProgramTempPath = IO.Path.GetTempPath()
         If Not DalnenixConfig.ProgramTempPath.EndsWith("\") Then DalnenixConfig.ProgramTempPath &= "\"
+        If DalnenixConfig.DownloadPath = "" Then DalnenixConfig.DownloadPath = DalnenixConfig.ProgramTempPath
+        If DalnenixConfig.UpdateServer = "" Then DalnenixConfig.UpdateServer = "http://updates.example/update.xml"
         DalnenixConfig.ProgramLanguagePath = DalnenixConfig.ProgramRunPath & "\Language"
         If DalnenixConfig.LanguageFile = "" Then DalnenixConfig.LanguageFile = "Korean.xml"
         setLanguage()
@@ -123,6 +125,10 @@ Module modDalneNix
         End Try
     End Function
     Public Function DBOn(ByVal ConnectCount As Integer) As Boolean
+        If DalnenixConfig.DatabaseType <> "" Then
+            SqlConnectString = DalnenixConfig.DatabaseConnectString
+            Return DBConnect(DalnenixConfig.DatabaseType, ConnectCount)
+        End If
         SqlConnectString = "Server=memo-db.example;uid=<db-user>;pwd=<db-password>;Database=DalneNix"
         If DBConnect("mssql", ConnectCount) = False Then
             SqlConnectString = "Server=memo-db.example:81;uid=<db-user>;pwd=<db-password>;Database=DalneNix"
