@@ -95,7 +95,7 @@ Module modFunction
             Return Nothing
         End Try
     End Function
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpClassName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
     Public Declare Auto Function SendMessage Lib "user32" (ByVal hWnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As IntPtr) As Integer
     Public Const WM_COPYDATA As Integer = &H4A
     Public Function FileDelete(ByVal FileName As String) As Boolean
@@ -883,8 +883,8 @@ Module modFunction
         End If
     End Sub
     Public Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" _
-            (ByVal lpstrCommand As String, _
-            ByVal lpstrReturnString As String, _
+            (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpstrCommand As String, _
+            <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpstrReturnString As String, _
             ByVal uReturnLength As Long, _
             ByVal hwndback As Long) As Long
 #Region "윈도우 효과"
