@@ -11,6 +11,7 @@ Public Class ListViewEx
     End Structure
 
     Private EmbeddedControls As New List(Of EmbeddedControl)
+    Private WithEvents timPlace As New Timer With {.Interval = 100}
 
     Public Sub AddControl(ByVal ctl As Control, ByVal column As Integer, ByVal itemIndex As Integer)
         Dim ec As EmbeddedControl
@@ -20,13 +21,16 @@ Public Class ListViewEx
         EmbeddedControls.Add(ec)
         Me.Controls.Add(ctl)
         PlaceControls()
+        timPlace.Start()
     End Sub
 
-    ' Each control takes the bounds of its cell; one whose item is scrolled away is hidden.
+    ' Each control takes the bounds of its cell. One whose item is gone or scrolled above the first
+    ' shown item is moved out of sight rather than hidden: under Mono a child hidden and shown again
+    ' after the list has scrolled is never drawn.
     Private Sub PlaceControls()
         For Each ec As EmbeddedControl In EmbeddedControls
             If ec.ItemIndex >= Me.Items.Count Or ec.Column >= Me.Columns.Count Then
-                ec.Control.Visible = False
+                ec.Control.Top = -ec.Control.Height
                 Continue For
             End If
             Dim row As Rectangle = Me.Items(ec.ItemIndex).Bounds
@@ -34,24 +38,19 @@ Public Class ListViewEx
             For c As Integer = 0 To ec.Column - 1
                 x += Me.Columns(c).Width
             Next
+            If Me.TopItem IsNot Nothing AndAlso ec.ItemIndex < Me.TopItem.Index Then row.Y = -row.Height
             ec.Control.Bounds = New Rectangle(x, row.Top, Me.Columns(ec.Column).Width, row.Height)
-            ec.Control.Visible = (Me.TopItem Is Nothing OrElse ec.ItemIndex >= Me.TopItem.Index) And row.Top < Me.ClientSize.Height
         Next
     End Sub
 
-    Protected Overrides Sub OnColumnWidthChanged(ByVal e As ColumnWidthChangedEventArgs)
-        MyBase.OnColumnWidthChanged(e)
+    ' The list raises no event when it is scrolled (under Mono not even a message), so the cells are
+    ' followed by a timer while there are controls to keep in place.
+    Private Sub timPlace_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timPlace.Tick
         PlaceControls()
     End Sub
 
-    Protected Overrides Sub OnResize(ByVal e As EventArgs)
-        MyBase.OnResize(e)
-        PlaceControls()
-    End Sub
-
-    Protected Overrides Sub WndProc(ByRef m As Message)
-        MyBase.WndProc(m)
-        ' WM_PAINT, WM_VSCROLL, WM_HSCROLL, WM_MOUSEWHEEL: the items may have moved.
-        If m.Msg = &HF Or m.Msg = &H115 Or m.Msg = &H114 Or m.Msg = &H20A Then PlaceControls()
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then timPlace.Dispose()
+        MyBase.Dispose(disposing)
     End Sub
 End Class

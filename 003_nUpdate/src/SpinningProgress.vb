@@ -34,6 +34,11 @@ Public Class SpinningProgress
         TransistionSegment = TransistionSegment + 1
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then timSpin.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
     ' Segments trailing the highlighted one fade out, so the ring seems to turn.
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
