@@ -49,7 +49,7 @@ Public Class FormEx
             _BottomMost = value
             If value Then
                 Me.TopMost = False
-                If Me.IsHandleCreated Then Me.SendToBack()
+                If Me.IsHandleCreated Then SendToBottom()
             End If
         End Set
     End Property
@@ -77,7 +77,20 @@ Public Class FormEx
 
     Protected Overrides Sub OnActivated(ByVal e As EventArgs)
         MyBase.OnActivated(e)
-        If _BottomMost Then Me.SendToBack()
+        If _BottomMost Then SendToBottom()
+    End Sub
+
+    ''' <summary>
+    ''' SendToBack puts a top-level window under all others on .NET; Mono's leaves it where it is,
+    ''' so there its own z-order call lowers the window.
+    ''' </summary>
+    Private Sub SendToBottom()
+        Dim xplat As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso xplat IsNot Nothing Then
+            xplat.GetMethod("SetZOrder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, New Object() {Me.Handle, IntPtr.Zero, False, True})
+        Else
+            Me.SendToBack()
+        End If
     End Sub
 
 End Class

@@ -20,14 +20,14 @@ Public Class ucrFileSendItem
     Public Property IDX As Integer
 
     Public Sub New()
-        Me.Height = 34
+        Me.Height = 38
         Me.Padding = New Padding(2)
         Me.BorderStyle = BorderStyle.FixedSingle
         labInfo.Dock = DockStyle.Fill
         labInfo.TextAlign = ContentAlignment.MiddleLeft
         labInfo.AutoEllipsis = True
         lwbSeek.Dock = DockStyle.Bottom
-        lwbSeek.Height = 13
+        lwbSeek.Height = 16
         lwbSeek.BarColor = Color.FromArgb(255, 192, 255)
         lwbSeek.TextAlign = ContentAlignment.MiddleCenter
         Me.Controls.Add(labInfo)
