@@ -1002,7 +1002,7 @@ Partial Class frmNote
         Me.panText.BackColor = System.Drawing.Color.Transparent
         Me.panText.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.panText.BorderColor = System.Drawing.Color.Red
-        Me.panText.BorderWidth = 1
+        Me.panText.BorderSize = 1
         Me.panText.Controls.Add(Me.txtText)
         Me.panText.Controls.Add(Me.linText)
         Me.panText.Controls.Add(Me.panTools)

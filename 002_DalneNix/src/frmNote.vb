@@ -119,7 +119,7 @@ Partial Public Class frmNote
     Friend WithEvents mnuLineAligen As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuNoteSizeIcon2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuNoteSizeIcon As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents panText As com.dallera.win32.PanelEx
+    Friend WithEvents panText As PanelEx
     Friend WithEvents mnuImageInsert2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuIndent As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuIndent2 As System.Windows.Forms.ToolStripMenuItem
