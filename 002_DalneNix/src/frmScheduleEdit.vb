@@ -37,7 +37,7 @@ Public Class frmScheduleEdit
             Else
                 ' The default subject is the current month and day followed by the localized alarm
                 ' word.
-                txtSubject.Text = Month(Now) & gtLanguage.System.Month & " " & Day(Now) & gtLanguage.System.Day & " " & gtLanguage.ManagementForm.labAlralm
+                txtSubject.Text = Month(Now) & gtLanguage.System.Month & " " & Now.Day & gtLanguage.System.Day & " " & gtLanguage.ManagementForm.labAlralm
                 txtText.Text = ""
                 txtGroup.Text = ""
                 txtGroupKey.Text = ""
@@ -143,7 +143,7 @@ Public Class frmScheduleEdit
 
 
             Else
-                cobScheduleDay.Text = Day(Now)
+                cobScheduleDay.Text = Now.Day
                 For iIDX = 0 To 6
                     labWeek(iIDX).BackColor = Color.White
                     labWeek(iIDX).Tag = "0"
@@ -337,7 +337,7 @@ Public Class frmScheduleEdit
             With ScheduleList(sIDX)
                 ' The ID joins the current time parts and the new index as plain numbers, with no
                 ' padding.
-                .IDX = "S" & Year(Now) & Month(Now) & Day(Now) & Hour(Now) & Minute(Now) & Second(Now) & Now.Millisecond & sIDX
+                .IDX = "S" & Year(Now) & Month(Now) & Now.Day & Hour(Now) & Minute(Now) & Second(Now) & Now.Millisecond & sIDX
             End With
             ScheduleList(sIDX).CreateUser = DalnenixConfig.UserName
             ScheduleList(sIDX).CreateDate = Now
