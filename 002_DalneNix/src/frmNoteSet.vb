@@ -353,7 +353,7 @@ Public Class frmNoteSet
 
         If NoteAutoHidden Then wMouseHook.InstallHook() Else wMouseHook.RemoveHook()
 
-        ProcessSend("DalneNix_Management", Message.NoteUpdate, NoteList(nIDX).IDX)
+        ProcessSend("DalneNix_Management", 21, NoteList(nIDX).IDX)
         My.Computer.Audio.Stop()
         DialogResult = MsgBoxResult.Ok
         Close()
