@@ -139,6 +139,24 @@ Partial Public Class frmNote
 
     End Sub
 
+    ''' <summary>
+    ''' The editing items the designer starts disabled are enabled when they can act: undo and redo
+    ''' when the text has a step, cut and delete with a selection, paste with text or an image on
+    ''' the clipboard.
+    ''' </summary>
+    Sub setMenuEnabled()
+        mnuUndo.Enabled = txtText.CanUndo
+        mnuUndo2.Enabled = txtText.CanUndo
+        mnuRedo.Enabled = txtText.CanRedo
+        mnuRedo2.Enabled = txtText.CanRedo
+        mnuCut.Enabled = txtText.SelectionLength > 0
+        mnuCut2.Enabled = txtText.SelectionLength > 0
+        mnuDelete.Enabled = txtText.SelectionLength > 0
+        mnuDelete2.Enabled = txtText.SelectionLength > 0
+        mnuPaste.Enabled = Clipboard.ContainsText Or Clipboard.ContainsImage
+        mnuPaste2.Enabled = mnuPaste.Enabled
+    End Sub
+
 #Region "----- NuteEdit Menu ------------------------------------------------------"
     Private Sub mnuNoteFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNoteFileOpen.Click, mnuNoteFileOpen2.Click
         ' A note is blocked only when it has a password and is in the locked state. A locked note
