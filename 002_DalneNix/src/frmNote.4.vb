@@ -320,6 +320,23 @@ Partial Public Class frmNote
         End If
     End Sub
 
+    ''' <summary>
+    ''' Shrinks the note to the icon at the head of its title bar (State 3), or opens it again when
+    ''' it already is one. An open note is first collapsed by NoteSizeSet, which keeps its bounds.
+    ''' </summary>
+    Private Sub mnuNoteSizeIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNoteSizeIcon.Click, mnuNoteSizeIcon2.Click
+        Dim nState As Integer = NoteList(nIDX).State
+        MenuClickReSize = True
+        If nState <> 2 Then NoteSizeSet()
+        MenuClickReSize = False
+        If nState = 3 Or NoteList(nIDX).State <> 2 Then Exit Sub
+        Width = picNoteICon.Width + Padding.Horizontal
+        NoteList(nIDX).State = 3
+        mnuNoteSizeIcon.Checked = True
+        mnuNoteSizeIcon2.Checked = True
+        setNoteSave()
+    End Sub
+
     Private Sub labSubject_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles labSubject.MouseDown, picNoteICon.MouseDown
         ' Ctrl+left click switches the subject to an inline text box. A drag can still start
         ' afterwards unless the note is locked.
