@@ -1142,6 +1142,24 @@ Module modNote
         Return True
 
     End Function
+    ''' <summary>
+    ''' Started on its own thread with the note's list position, as frmNote.thSave does.
+    ''' </summary>
+    Public Sub NoteSave(ByVal o As Object)
+        SaveNoteFile(CInt(o))
+    End Sub
+    ''' <summary>
+    ''' Fills the tray's note list (frmStart.mnuList) with one item per note that is not deleted. An
+    ''' item's Name is the note's IDX, which frmStart.mnuNoteList_Click looks up.
+    ''' </summary>
+    Public Sub setNoteListMenu()
+        frmStart.mnuList.DropDownItems.Clear()
+        For i As Integer = 0 To modNote.NoteList.Length - 1
+            If modNote.NoteList(i).State <> modNote.NoteState.Delete Then
+                frmStart.mnuList.DropDownItems.Add(modNote.NoteList(i).Subject, Nothing, AddressOf frmStart.mnuNoteList_Click).Name = modNote.NoteList(i).IDX
+            End If
+        Next
+    End Sub
 
 
 End Module
