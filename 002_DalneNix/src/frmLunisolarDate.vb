@@ -22,7 +22,7 @@ Public Class frmLunisolarDate
         Try
             If e.KeyCode = Windows.Forms.Keys.Enter Then
                 ' The checkbox picks the leap month when the lunar month repeats.
-                Dim objLD As New LunisolarDate(CDate(txtLunisolar.Text).Year, CDate(txtLunisolar.Text).Month, CDate(txtLunisolar.Text).Day, chkLeapMonth.Checked)
+                Dim objLD As New LunisolarDate(Val(Mid(txtLunisolar.Text, 1, 4)), Val(Mid(txtLunisolar.Text, 6, 2)), Val(Mid(txtLunisolar.Text, 9, 2)), chkLeapMonth.Checked) ' lunar 02-30 is no solar date for CDate
                 txtSolar.Text = StringDate(CDate(objLD.SolarDate.ToLongDateString))
             End If
         Catch ex As Exception
@@ -34,7 +34,7 @@ Public Class frmLunisolarDate
         Try
             If e.KeyCode = Windows.Forms.Keys.Enter Then
                 Dim objLD As LunisolarDate = LunisolarDate.ConvertFromSolarDate(CDate(txtSolar.Text))
-                txtLunisolar.Text = StringDate(CDate(objLD.Year & "-" & objLD.Month & "-" & objLD.Day))
+                txtLunisolar.Text = objLD.Year & "-" & Format(objLD.Month, "00") & "-" & Format(objLD.Day, "00")
                 chkLeapMonth.Checked = objLD.LeapMonth
                 labLunisolar.Text = objLD.SexagenaryCycle & "년 " & objLD.Terrestrial & "띠"
             End If
