@@ -117,7 +117,17 @@ Module modDalneNix
         If DalnenixConfig.LanguageFile = "" Then DalnenixConfig.LanguageFile = Dir(DalnenixConfig.ProgramLanguagePath & "\*.xml")
         setLanguage()
 
-        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1 Then
+        Dim DuplicateRun As Boolean = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1
+        ' Under Mono other copies are not listed under the exe's name; a copy whose message server
+        ' runs answers on 7610, as StateCheckTH tests a user.
+        Try
+            Dim sock As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+            sock.Connect("127.0.0.1", 7610)
+            sock.Close()
+            DuplicateRun = True
+        Catch ex As Exception
+        End Try
+        If DuplicateRun Then
             Select Case DalnenixConfig.DuplicateRun
                 Case 1 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "NewNote")
                 Case 2 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "Show")
