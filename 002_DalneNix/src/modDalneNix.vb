@@ -61,6 +61,7 @@ Module modDalneNix
         IO.Directory.CreateDirectory(DalnenixConfig.ProgramRunPath & "\Data")
         If SetupFileRead() = False Then DalnenixConfig.DataPath = "%Run%\Data"
         DalnenixConfig.ProgramRunPath = Application.StartupPath
+        DalnenixConfig.ProgramDataPath = DalnenixConfig.ProgramRunPath & "\Data"
         If DalnenixConfig.ProgramTempPath = "" Then DalnenixConfig.ProgramTempPath = IO.Path.GetTempPath()
         If Not DalnenixConfig.ProgramTempPath.EndsWith("\") Then DalnenixConfig.ProgramTempPath &= "\"
         If DalnenixConfig.DownloadPath = "" Then DalnenixConfig.DownloadPath = DalnenixConfig.ProgramTempPath
@@ -169,73 +170,6 @@ Module modDalneNix
                 Exit Sub
             End If
         End If
-    End Sub
-    ''' <summary>
-    ''' Start-up, run from frmStart's Load. Setup.cnf may be missing, so its paths get defaults.
-    ''' A second copy hands its DuplicateRun action to the running one through the message server
-    ''' and ends before binding the port. ProgramRun is set last: notes are saved only after it.
-    ''' </summary>
-    Public Sub Main()
-        DalnenixConfig.ProgramRunPath = Application.StartupPath
-        If Not IO.Directory.Exists(DalnenixConfig.ProgramRunPath & "\Data") Then IO.Directory.CreateDirectory(DalnenixConfig.ProgramRunPath & "\Data")
-        SetupFileRead()
-        ' Setup.cnf holds its own ProgramRunPath; the folder the program runs from wins.
-        DalnenixConfig.ProgramRunPath = Application.StartupPath
-        DalnenixConfig.ProgramDataPath = DalnenixConfig.ProgramRunPath & "\Data"
-        DalnenixConfig.ProgramLanguagePath = DalnenixConfig.ProgramRunPath & "\Language"
-        If DalnenixConfig.DataPath = "" Then DalnenixConfig.DataPath = "%Run%\Data"
-        If DalnenixConfig.WindowsUserPathUse Then DalnenixConfig.DataPath = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
-        If DalnenixConfig.ProgramTempPath = "" Then DalnenixConfig.ProgramTempPath = IO.Path.GetTempPath()
-        If DalnenixConfig.LanguageFile = "" Then DalnenixConfig.LanguageFile = Dir(DalnenixConfig.ProgramLanguagePath & "\*.xml")
-        setLanguage()
-
-        Dim DuplicateRun As Boolean = Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1
-        ' Under Mono other copies are not listed under the exe's name; a copy whose message server
-        ' runs answers on 7610, as StateCheckTH tests a user.
-        Try
-            Dim sock As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
-            sock.Connect("127.0.0.1", 7610)
-            sock.Close()
-            DuplicateRun = True
-        Catch ex As Exception
-        End Try
-        If DuplicateRun Then
-            Select Case DalnenixConfig.DuplicateRun
-                Case 1 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "NewNote")
-                Case 2 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "Show")
-                Case 3 : DalnenixSendMessage("127.0.0.1", DalnenixConfig.UserName, "[COMMAND]", "OpenClose")
-                Case Else : MsgBox("컴잇이 이미 실행 중입니다.", MsgBoxStyle.Information)
-            End Select
-            End
-        End If
-
-        StartRead()
-        ScreenX1 = Screen.PrimaryScreen.WorkingArea.Left
-        ScreenY1 = Screen.PrimaryScreen.WorkingArea.Top
-        ScreenX2 = Screen.PrimaryScreen.WorkingArea.Right
-        ScreenY2 = Screen.PrimaryScreen.WorkingArea.Bottom
-        frmStart.labDisplayCnt.Text = Screen.AllScreens.Length & " Display"
-        frmStart.labVersion.Text = Application.ProductVersion
-        If DalnenixConfig.SoundEffect Then setSount()
-
-        setMessageServer()
-        ServerFile = New BCServerManager(7611)
-        If DalnenixConfig.ReceiveServerRun Then ServerFile.StartManager()
-        If IO.Directory.Exists(DalnenixConfig.ProgramRunPath & "\Plugin") Then PluginRead()
-
-        NoteReads(False)
-        ShowNoteList(False)
-        wKeyboardHook.InstallHook()
-        If NoteAutoHidden Then wMouseHook.InstallHook()
-        frmStart.timLanguage.Start()
-        frmStart.Timer.Start()
-        frmStart.timSchedule.Start()
-        If DalnenixConfig.AutoUpdate Then
-            Dim t As New Threading.Thread(AddressOf frmStart.setDalneNixUpdate)
-            t.IsBackground = True
-            t.Start()
-        End If
-        ProgramRun = True
     End Sub
     Public Sub StartRead()
         'Computer
