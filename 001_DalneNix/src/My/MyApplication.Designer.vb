@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.frmStart
+            Me.MainForm = Global.DalneNix.frmStart
         End Sub
     End Class
 End Namespace
