@@ -363,7 +363,7 @@ Public Class frmGroup
         frmUserEdit.ShowDialog()
 
         ' The user list is written even when the dialog added nothing.
-        FileSave(DalnenixConfig.ProgramDataPath & "\User.cnf", UserToXML)
+        FileXMLSave(DalnenixConfig.ProgramDataPath & "\User.cnf", UserToXML)
 
         If chkUserView.Checked And Not (frmUserEdit.uIDX = -1) Then
             Dim GroupList() As TreeNode = trvGroup.Nodes.Find(UserList(frmUserEdit.uIDX).Group, True)

@@ -155,7 +155,7 @@ Public Class frmKeyMacro
     ''' application.
     ''' </summary>
     Public Sub setSave()
-        FileSave(DalnenixConfig.ProgramDataPath & "\KeyMacro.cnf", KeymacroToXML)
+        FileXMLSave(DalnenixConfig.ProgramDataPath & "\KeyMacro.cnf", KeymacroToXML)
         ProcessSend("DalneNix5.exe", 50, "")
 
     End Sub

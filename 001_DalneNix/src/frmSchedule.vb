@@ -106,7 +106,7 @@ Public Class frmSchedule
     End Sub
 
     Private Sub lsvSchedule_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lsvSchedule.ColumnClick
-        Call modDalneNix.setSortListView(Me.lsvSchedule, e.Column)
+        Call setSortListView(Me.lsvSchedule, e.Column)
     End Sub
 
 
@@ -172,7 +172,7 @@ Public Class frmSchedule
 
     Public Sub setSave()
         ' The file is written before the other process is notified.
-        FileSave(DalnenixConfig.ProgramDataPath & "\" & "Schedule.cnf", ScheduleToXML())
+        FileXMLSave(DalnenixConfig.ProgramDataPath & "\" & "Schedule.cnf", ScheduleToXML())
         ProcessSend("DalneNix5.exe", 30, "")
     End Sub
 

@@ -270,7 +270,7 @@ Public Class frmUser
     ''' Writes User.cnf, then passes code 40 to ProcessSend for DalneNix5.exe.
     ''' </summary>
     Public Sub setSave()
-        FileSave(DalnenixConfig.ProgramDataPath + "\User.cnf", modUser.UserToXML)
+        FileXMLSave(DalnenixConfig.ProgramDataPath + "\User.cnf", modUser.UserToXML)
         ProcessSend("DalneNix5.exe", 40, "")
     End Sub
 
@@ -359,7 +359,7 @@ Public Class frmUser
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        modDalneNix.FileSave(modConfig.DalnenixConfig.ProgramDataPath + "\User.cnf", modUser.UserToXML)
+        FileXMLSave(modConfig.DalnenixConfig.ProgramDataPath + "\User.cnf", modUser.UserToXML)
         Close()
     End Sub
 

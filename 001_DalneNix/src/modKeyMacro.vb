@@ -133,7 +133,7 @@ Module modKeyMacro
     ''' </summary>
     Function KeyMacroFileRead() As Boolean
         Try
-            XMLToKeymacro(FileLoad(DalnenixConfig.ProgramDataPath & "\KeyMacro.cnf"))
+            XMLToKeymacro(FileXMLLoad(DalnenixConfig.ProgramDataPath & "\KeyMacro.cnf"))
         Catch ex As Exception
             Return False
         End Try
@@ -144,7 +144,7 @@ Module modKeyMacro
 
         Try
             ' KeymacroToXML builds the whole document from KeyMacroList at the moment of saving.
-            FileSave(DalnenixConfig.ProgramDataPath & "\KeyMacro.cnf", KeymacroToXML)
+            FileXMLSave(DalnenixConfig.ProgramDataPath & "\KeyMacro.cnf", KeymacroToXML)
         Catch ex As Exception
             Return False
         End Try

@@ -594,7 +594,7 @@ Module modNote
             ' see a shortened or partly loaded list.
             Application.DoEvents()
             ReDim Preserve NoteList(nLine)
-            NoteList(nLine) = XMLToNote(FileLoad(DalnenixConfig.ProgramDataPath & "\" & tmpDirView(nLine)))
+            NoteList(nLine) = XMLToNote(FileXMLLoad(DalnenixConfig.ProgramDataPath & "\" & tmpDirView(nLine)))
         Next
 
     End Sub
@@ -626,7 +626,7 @@ Module modNote
             ' On failure a message box is shown, -1 is returned and NoteList(nIDX) keeps its
             ' previous contents. XMLToNote catches its own errors, so only loading errors reach
             ' this Catch.
-            NoteList(nIDX) = XMLToNote(FileLoad(DalnenixConfig.ProgramDataPath & "\" & NoteList(nIDX).IDX & ".dat"))
+            NoteList(nIDX) = XMLToNote(FileXMLLoad(DalnenixConfig.ProgramDataPath & "\" & NoteList(nIDX).IDX & ".dat"))
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -645,7 +645,7 @@ Module modNote
 
             ' The file name comes from IDX alone, so two entries with the same IDX write the same
             ' file. Any exception returns False.
-            FileSave(DalnenixConfig.ProgramDataPath & "\" & NoteList(nIDX).IDX & ".dat", NoteToXML(nIDX))
+            FileXMLSave(DalnenixConfig.ProgramDataPath & "\" & NoteList(nIDX).IDX & ".dat", NoteToXML(nIDX))
 
         Catch ex As Exception
             Return False

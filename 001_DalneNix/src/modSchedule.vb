@@ -343,7 +343,7 @@ Module modSchedule
     ''' </summary>
     Function ScheduleFileRead() As Boolean
         Try
-            XMLToSchedule(FileLoad(DalnenixConfig.ProgramDataPath & "\Schedule.cnf"))
+            XMLToSchedule(FileXMLLoad(DalnenixConfig.ProgramDataPath & "\Schedule.cnf"))
         Catch ex As Exception
             Return False
         End Try
@@ -352,7 +352,7 @@ Module modSchedule
     End Function
     Function ScheduleFileSave() As Boolean
         Try
-            FileSave(DalnenixConfig.ProgramDataPath & "\Schedule.cnf", ScheduleToXML())
+            FileXMLSave(DalnenixConfig.ProgramDataPath & "\Schedule.cnf", ScheduleToXML())
         Catch ex As Exception
             Return False
         End Try

@@ -167,7 +167,7 @@ Module modUser
     ''' </summary>
     Public Function UserFileRead() As Boolean
         Try
-            XMLToUser(FileLoad(DalnenixConfig.ProgramDataPath & "\User.cnf"))
+            XMLToUser(FileXMLLoad(DalnenixConfig.ProgramDataPath & "\User.cnf"))
         Catch ex As Exception
             Return False
         End Try
@@ -177,7 +177,7 @@ Module modUser
 
     Public Function UserFileSave() As Boolean
         Try
-            FileSave(DalnenixConfig.ProgramDataPath & "\User.cnf", UserToXML)
+            FileXMLSave(DalnenixConfig.ProgramDataPath & "\User.cnf", UserToXML)
         Catch ex As Exception
             Return False
         End Try
