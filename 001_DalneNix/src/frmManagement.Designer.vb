@@ -35,26 +35,43 @@ Partial Class frmManagement
         Me.btnDelete = New System.Windows.Forms.ToolStripButton()
         Me.btnSave = New System.Windows.Forms.ToolStripButton()
         Me.btnReload = New System.Windows.Forms.ToolStripButton()
-        Me.linGroup = New System.Windows.Forms.ToolStripSeparator()
-        Me.txtSearch = New System.Windows.Forms.ToolStripTextBox()
-        Me.linSortType = New System.Windows.Forms.ToolStripSeparator()
-        Me.cobSortType = New System.Windows.Forms.ToolStripComboBox()
+        Me.panTop = New System.Windows.Forms.Panel()
+        Me.linGroup = New System.Windows.Forms.Label()
+        Me.txtSearch = New System.Windows.Forms.TextBox()
+        Me.linSortType = New System.Windows.Forms.Label()
+        Me.cobSortType = New System.Windows.Forms.ComboBox()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.txtBottomMsg = New System.Windows.Forms.ToolStripStatusLabel()
         Me.panMain = New System.Windows.Forms.Panel()
         Me.txtViewGroupKey = New System.Windows.Forms.TextBox()
+        Me.panTop.SuspendLayout()
         Me.tspMain.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
+        'panTop
+        '
+        Me.panTop.Controls.Add(Me.tspMain)
+        Me.panTop.Controls.Add(Me.linGroup)
+        Me.panTop.Controls.Add(Me.txtSearch)
+        Me.panTop.Controls.Add(Me.linSortType)
+        Me.panTop.Controls.Add(Me.cobSortType)
+        Me.panTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.panTop.Location = New System.Drawing.Point(0, 0)
+        Me.panTop.Name = "panTop"
+        Me.panTop.Padding = New System.Windows.Forms.Padding(0, 2, 2, 2)
+        Me.panTop.Size = New System.Drawing.Size(684, 25)
+        Me.panTop.TabIndex = 0
+        '
         'tspMain
         '
+        Me.tspMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tspMain.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.tspMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnGroup, Me.btnNote, Me.btnSchedule, Me.btnUser, Me.btnKeyMacro, Me.line1, Me.btnAdd, Me.btnEdit, Me.btnDelete, Me.btnSave, Me.btnReload, Me.linGroup, Me.txtSearch, Me.linSortType, Me.cobSortType})
-        Me.tspMain.Location = New System.Drawing.Point(0, 0)
+        Me.tspMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnGroup, Me.btnNote, Me.btnSchedule, Me.btnUser, Me.btnKeyMacro, Me.line1, Me.btnAdd, Me.btnEdit, Me.btnDelete, Me.btnSave, Me.btnReload})
+        Me.tspMain.Location = New System.Drawing.Point(0, 2)
         Me.tspMain.Name = "tspMain"
         Me.tspMain.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
-        Me.tspMain.Size = New System.Drawing.Size(684, 25)
+        Me.tspMain.Size = New System.Drawing.Size(430, 21)
         Me.tspMain.TabIndex = 0
         Me.tspMain.Text = "ToolStrip1"
         '
@@ -155,25 +172,39 @@ Partial Class frmManagement
         '
         'linGroup
         '
+        Me.linGroup.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.linGroup.Dock = System.Windows.Forms.DockStyle.Right
+        Me.linGroup.Location = New System.Drawing.Point(430, 2)
         Me.linGroup.Name = "linGroup"
-        Me.linGroup.Size = New System.Drawing.Size(6, 25)
+        Me.linGroup.Size = New System.Drawing.Size(2, 21)
+        Me.linGroup.TabIndex = 1
         '
         'txtSearch
         '
         Me.txtSearch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtSearch.Dock = System.Windows.Forms.DockStyle.Right
+        Me.txtSearch.Location = New System.Drawing.Point(432, 2)
         Me.txtSearch.Name = "txtSearch"
-        Me.txtSearch.Size = New System.Drawing.Size(150, 25)
+        Me.txtSearch.Size = New System.Drawing.Size(150, 21)
+        Me.txtSearch.TabIndex = 2
         '
         'linSortType
         '
+        Me.linSortType.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.linSortType.Dock = System.Windows.Forms.DockStyle.Right
+        Me.linSortType.Location = New System.Drawing.Point(582, 2)
         Me.linSortType.Name = "linSortType"
-        Me.linSortType.Size = New System.Drawing.Size(6, 25)
+        Me.linSortType.Size = New System.Drawing.Size(2, 21)
+        Me.linSortType.TabIndex = 3
         '
         'cobSortType
         '
+        Me.cobSortType.Dock = System.Windows.Forms.DockStyle.Right
         Me.cobSortType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cobSortType.Location = New System.Drawing.Point(584, 2)
         Me.cobSortType.Name = "cobSortType"
-        Me.cobSortType.Size = New System.Drawing.Size(90, 25)
+        Me.cobSortType.Size = New System.Drawing.Size(98, 20)
+        Me.cobSortType.TabIndex = 4
         '
         'StatusStrip1
         '
@@ -215,10 +246,12 @@ Partial Class frmManagement
         Me.Controls.Add(Me.panMain)
         Me.Controls.Add(Me.txtViewGroupKey)
         Me.Controls.Add(Me.StatusStrip1)
-        Me.Controls.Add(Me.tspMain)
+        Me.Controls.Add(Me.panTop)
         Me.Name = "frmManagement"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "DalneNix Management"
+        Me.panTop.ResumeLayout(False)
+        Me.panTop.PerformLayout()
         Me.tspMain.ResumeLayout(False)
         Me.tspMain.PerformLayout()
         Me.StatusStrip1.ResumeLayout(False)
@@ -239,10 +272,11 @@ Partial Class frmManagement
     Friend WithEvents btnDelete As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnSave As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnReload As System.Windows.Forms.ToolStripButton
-    Friend WithEvents linGroup As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents txtSearch As System.Windows.Forms.ToolStripTextBox
-    Friend WithEvents linSortType As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents cobSortType As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents panTop As System.Windows.Forms.Panel
+    Friend WithEvents linGroup As System.Windows.Forms.Label
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents linSortType As System.Windows.Forms.Label
+    Friend WithEvents cobSortType As System.Windows.Forms.ComboBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents txtBottomMsg As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents panMain As System.Windows.Forms.Panel
