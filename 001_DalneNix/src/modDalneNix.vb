@@ -9,13 +9,15 @@ Module modDalneNix
     ''' </summary>
     Public Sub Main()
         DalnenixConfig.ProgramRunPath = Application.StartupPath
-        SetupFileRead()
+        ' The same defaults as the client's Main when Setup.cnf or its LanguageFile is missing.
+        If SetupFileRead() = False Then DalnenixConfig.DataPath = "%Run%\Data"
         ' Setup.cnf also holds a ProgramRunPath; this program runs from its own folder.
         DalnenixConfig.ProgramRunPath = Application.StartupPath
         DalnenixConfig.ProgramDataPath = DalnenixConfig.DataPath
         DalnenixConfig.ProgramDataPath = Replace(DalnenixConfig.ProgramDataPath, "%Run%", DalnenixConfig.ProgramRunPath)
         DalnenixConfig.ProgramDataPath = Replace(DalnenixConfig.ProgramDataPath, "%Temp%", IO.Path.GetTempPath())
         DalnenixConfig.ProgramLanguagePath = DalnenixConfig.ProgramRunPath & "\Language"
+        If DalnenixConfig.LanguageFile = "" Then DalnenixConfig.LanguageFile = "Korean.xml"
         ConfigFileRead()
 
         setLanguage()
