@@ -1,0 +1,3 @@
+<TestFixture>
+Public Class ManagementTests
+End Class
