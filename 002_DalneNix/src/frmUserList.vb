@@ -73,8 +73,8 @@ Public Class frmUserList
         End If
         Dim idx As Integer = getUserIndex(n.Name)
         If n.ImageKey = "User" And idx <> -1 Then
-            ' UserChange is set only when a user's group actually differs, and setSave uses it to
-            ' decide whether to write the user file.
+            ' UserChange is set when a user's group actually differs (and by add, edit and delete),
+            ' and setSave uses it to decide whether to write the user file.
             If UserList(idx).Group <> pNode Then
                 UserList(idx).Group = pNode
                 Me.UserChange = True
@@ -142,8 +142,9 @@ Public Class frmUserList
             frmUserEdit.txtGroupKey.Text = ""
         End If
         If frmUserEdit.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Me.setSave()
             Me.setList()
+            Me.UserChange = True
+            Me.setSave()
         End If
     End Sub
 
@@ -151,8 +152,9 @@ Public Class frmUserList
         frmUserEdit.StartPosition = FormStartPosition.CenterParent
         frmUserEdit.uIDX = SelectUserIDX
         If frmUserEdit.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Me.setSave()
             Me.setList()
+            Me.UserChange = True
+            Me.setSave()
         End If
     End Sub
 
@@ -167,6 +169,7 @@ Public Class frmUserList
                 UserList(I) = UserList(I + 1)
             Next
             ReDim Preserve UserList(UserList.Length - 2)
+            Me.UserChange = True
             Me.setSave()
             Me.setList()
         End If

@@ -878,8 +878,12 @@ Module modFunction
     End Sub
     Public Sub FlushMemory()
         If DalnenixConfig.FlushMemory Then
-            Dim p As Process = Process.GetCurrentProcess()
-            p.MaxWorkingSet = p.MaxWorkingSet
+            Try
+                ' Mono has no working-set limits to set and throws here.
+                Dim p As Process = Process.GetCurrentProcess()
+                p.MaxWorkingSet = p.MaxWorkingSet
+            Catch ex As Exception
+            End Try
         End If
     End Sub
     Public Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" _
