@@ -9,18 +9,25 @@ Public Class dlgSystemOff
         End If
 
         '◇종료알림 레이블 수정
-        Select Case ScheduleList(aIDX).Type
-            Case 5
+        Select Case ScheduleList(aIDX).Command
+            Case 2
                 labMsg.Text = "시스템 로그오프"
-            Case 6
+            Case 3
                 labMsg.Text = "시스템 종료"
         End Select
+
+        ' The countdown takes the alarm's wait time (seconds) where one is set.
+        If ScheduleList(aIDX).PopupWaitTime > 0 Then
+            prbTime.Maximum = ScheduleList(aIDX).PopupWaitTime
+            prbTime.Value = ScheduleList(aIDX).PopupWaitTime
+        End If
+        timScheduleWait.Start()
 
     End Sub
 
     ''' <summary>
-    ''' The timer ticks every 1000 ms and takes 1 off a bar that starts at 30, so the command runs
-    ''' about thirty seconds after the timer starts.
+    ''' The timer ticks every 1000 ms and takes 1 off a bar that starts at the wait time (30 when
+    ''' none is set), so the command runs that many seconds after the timer starts.
     ''' </summary>
     Private Sub timScheduleWait_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                     Handles timScheduleWait.Tick
@@ -28,7 +35,7 @@ Public Class dlgSystemOff
         prbTime.Value = prbTime.Value - 1
         '◇프로그래스바가 거의 다되면 종료
         If prbTime.Value < 1 Then
-            Select Case ScheduleList(aIDX).Type
+            Select Case ScheduleList(aIDX).Command
                 Case 2
                     ' The -t 1 argument gives a one-second delay; -l logs off and -s shuts down.
                     Process.Start("ShutDown", "-l -t 1")
