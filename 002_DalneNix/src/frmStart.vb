@@ -618,10 +618,15 @@ Public Class frmStart
 
     End Sub
 
+    Private ScheduleMinute As String = ""
     Private Sub timSchedule_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timSchedule.Tick
         Dim i As Integer
+        ' The timer ticks twice a minute; each minute's alarms go off once.
+        Dim sNow As DateTime = Now
+        If ScheduleMinute = Format(sNow, "yyyyMMddHHmm") Then Exit Sub
+        ScheduleMinute = Format(sNow, "yyyyMMddHHmm")
         For i = 0 To ScheduleList.Length - 1
-            If getScheduleFlag(i, Now) = True Then
+            If getScheduleFlag(i, sNow) = True Then
                 Select Case ScheduleList(i).Command
                     Case 0
                         Dim msg As New dlgAlarmMsg
