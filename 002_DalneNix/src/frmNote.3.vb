@@ -424,7 +424,7 @@ Partial Public Class frmNote
     End Sub
 
 #Region "----- Schedule -----------------------------------------------------------"
-    Private Sub mnuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSchedule2.Click
+    Private Sub mnuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSchedule.Click, mnuSchedule2.Click
         ' When the schedule menu already lists items, a click more than one second after the last
         ' recorded one only stores the time and returns. The editor opens only on a second click
         ' within that second. With no items, it opens at once.
