@@ -56,6 +56,8 @@ Public Class dlgScreenCapture
         ' The overlay is hidden and closed before the screen is captured; otherwise the 20%-opaque
         ' overlay would still cover the screen during the capture.
         FinishCap()
+        ' Lets the windows under the overlay paint again before the screen is read.
+        Application.DoEvents()
         ' A click without any drag leaves drawRect empty at 0,0,0,0.
         imgRect = drawRect
         Debug.Print("draw at (" & imgRect.X & "," & imgRect.Y & ") (" &
