@@ -203,10 +203,10 @@ Partial Public Class frmNote
     Sub setScheduleSave()
         ' The whole schedule list is written before the note's menus are rebuilt from it.
         FileXMLSave(DalnenixConfig.ProgramDataPath & "\Schedule.cnf", ScheduleToXML())
+        mnuSchedule.DropDownItems.Clear()
+        mnuSchedule2.DropDownItems.Clear()
         If NoteScheduleLink(NoteList(nIDX).IDX) Then
             picSchedule.Visible = True
-            mnuSchedule.DropDownItems.Clear()
-            mnuSchedule2.DropDownItems.Clear()
             For i As Integer = 0 To ScheduleList.Length - 1
                 If ScheduleList(i).NoteIDX = NoteList(nIDX).IDX Then
                     mnuSchedule.DropDownItems.Add(ScheduleList(i).Subject, My.Resources.sSchedule)
