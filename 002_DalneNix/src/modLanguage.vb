@@ -8,6 +8,11 @@ Module modLanguage
     ''' them, so an older copy keeps the previous language's arrays.
     ''' </summary>
     Public gtLanguage As LanguageType
+    ' Mono's SGen GC (6.8) leaves a static Structure out of its root scan when the boxed Structure is
+    ' larger than both 2 KB and the module's statics (object.c compute_class_bitmap drops the bitmap it
+    ' reallocates for it), so gtLanguage's strings and arrays were freed under it. These 16 bytes of
+    ' statics make the module's static area big enough for the Structure's whole reference map.
+    Private gtLanguageGcPad As Decimal
 
     ''' <summary>
     ''' One member per top-level section of the language file. setLanguage finds each section by
