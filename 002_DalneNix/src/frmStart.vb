@@ -361,7 +361,7 @@ Public Class frmStart
                             myStream.Close()
                         End If
                         Dim file As New System.IO.FileInfo(savePath)
-                        If sendData.Seek = 0 And file.Length = sendData.Seek Then
+                        If file.Length = sendData.Seek Then
                             Call My.Computer.FileSystem.WriteAllBytes(savePath, sendData.Data, True)
                         End If
                     End If

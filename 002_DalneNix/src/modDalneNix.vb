@@ -36,6 +36,7 @@ Module modDalneNix
     Public NoteAutoColorIndex As Integer = -1
     Public ReceiveData() As Byte = {}
     Public ReceiveFileData() As Byte = {}
+    Private ReceiveFrom As Object
     Public NoteAllShow As Boolean = True
     Public NoteAutoHidden As Boolean = False
     Public NoteAutoHiddenList As New ListBox
@@ -551,6 +552,9 @@ Module modDalneNix
         If Data Is Nothing Then Exit Sub
         If Size > Data.Length Then Size = Data.Length
         If Size <= 0 Then Exit Sub
+        ' One connection carries one message: what a closed connection left without its end mark is dropped.
+        If sender IsNot ReceiveFrom Then ReceiveData = {}
+        ReceiveFrom = sender
         Dim ReceiveDataLenth As Long = ReceiveData.Length
         ReDim Preserve ReceiveData(ReceiveDataLenth + (Size - 1))
         Dim Idx As Long

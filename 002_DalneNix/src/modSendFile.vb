@@ -30,6 +30,7 @@ Module modSendFile
 
     Public WithEvents ServerFile As BCServerManager
     Dim _FileName As String
+    Dim ReceiveFileFrom As Object
     Public FileReceive As ReceiveInfoType
     Public FileReceiveBuffer As New ArrayList
 
@@ -39,6 +40,9 @@ Module modSendFile
         Dim uEncode As New System.Text.UTF8Encoding
         Dim SendBuffer() As Byte
 
+        ' One connection carries one frame: what a closed connection left without its end mark is dropped.
+        If sender IsNot ReceiveFileFrom Then ReDim ReceiveFileData(-1)
+        ReceiveFileFrom = sender
         n = ReceiveFileData.Length
         ReDim Preserve ReceiveFileData(n + Size - 1)
         For i = 0 To Size - 1
@@ -61,7 +65,6 @@ Module modSendFile
                 .FileName = getSeekByte(ReceiveFileData, 100)
                 .Seek = CInt("&H" & getSeekByte(ReceiveFileData, 10))
                 .TotelSize = CInt("&H" & getSeekByte(ReceiveFileData, 10))
-                .SendSize = CInt("&H" & getSeekByte(ReceiveFileData, 5))
                 .Data = ReceiveFileData
             End With
 
