@@ -101,7 +101,6 @@ Partial Class frmSendMessage
         Me.btnFileSend.Size = New System.Drawing.Size(17, 17)
         Me.btnFileSend.TabIndex = 4
         Me.btnFileSend.UseVisualStyleBackColor = True
-        Me.btnFileSend.Visible = False
         '
         'btnClear
         '

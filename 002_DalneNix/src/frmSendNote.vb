@@ -24,7 +24,8 @@ Public Class frmSendNote
         panSubject.Visible = NoteList(nIDX).SubjectBarShow
         labSubject.TextAlign = NoteList(nIDX).SubjectAlign
         labSubject.Text = NoteList(nIDX).Subject
-        txtText.Rtf = NoteList(nIDX).Text
+        ' A note never written yet has no text; Mono's Rtf takes no Nothing.
+        txtText.Rtf = NoteList(nIDX).Text & ""
         panNote.BackColor = NoteList(nIDX).Color
 
         ' Setting the index raises SelectedIndexChanged, which already fills the list once before
