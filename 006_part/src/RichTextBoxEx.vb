@@ -250,28 +250,32 @@ Namespace DalneNix
             Return rtf.ToString()
         End Function
 
-        ''' <summary>
-        ''' The box's RTF. Mono writes each character above 127 as \' and its code in hex (for 안, \'C548), which no reader
-        ''' takes back: those become \u escapes, found in the order the characters stand in Text.
-        ''' </summary>
+        ''' <summary>The box's RTF (on Mono through MonoRtf).</summary>
         Public Shadows Property Rtf() As String
             Get
-                Dim value As String = MyBase.Rtf, from As Integer = 0
-                If Not OnMono Then Return value
-                Dim fixed As New System.Text.StringBuilder
-                For Each ch As Char In Text
-                    If AscW(ch) < 128 Then Continue For
-                    Dim at As Integer = value.IndexOf("\'" & Hex(AscW(ch)), from, StringComparison.Ordinal)
-                    If at < 0 Then Exit For
-                    fixed.Append(value, from, at - from).Append(RtfText(ch.ToString()))
-                    from = at + 2 + Hex(AscW(ch)).Length
-                Next
-                Return fixed.Append(value, from, value.Length - from).ToString()
+                Return MonoRtf(MyBase.Rtf)
             End Get
             Set(ByVal value As String)
                 MyBase.Rtf = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Mono writes each character of the text above 127 as \' and its code in hex (for 안, \'C548), which no reader
+        ''' takes back: those become \u escapes, found in the order the characters stand in Text.
+        ''' </summary>
+        Private Function MonoRtf(ByVal value As String) As String
+            If Not OnMono Then Return value
+            Dim fixed As New System.Text.StringBuilder, from As Integer = 0
+            For Each ch As Char In Text
+                If AscW(ch) < 128 Then Continue For
+                Dim at As Integer = value.IndexOf("\'" & Hex(AscW(ch)), from, StringComparison.Ordinal)
+                If at < 0 Then Exit For
+                fixed.Append(value, from, at - from).Append(RtfText(ch.ToString()))
+                from = at + 2 + Hex(AscW(ch)).Length
+            Next
+            Return fixed.Append(value, from, value.Length - from).ToString()
+        End Function
 
         ''' <summary>Adds a piece of RTF (e.g. another box's Rtf) at the end.</summary>
         Public Sub AppendRtf(ByVal rtf As String)
