@@ -130,6 +130,22 @@ Public Class NetworkTests
     End Sub
 
     <Test>
+    Public Sub CheckIsAnsweredWithCheckOnToTheAskingIP()
+        Server = Listen(7610)
+        Try
+            Assert.IsTrue(DalnenixSendMessage("127.0.0.1", "tester", "[CHECK]", ""))
+            Assert.IsTrue(WaitFor(Function() ReceiveBuffer.Count = 1))
+            Process()
+            Assert.IsTrue(WaitFor(Function() ReceiveBuffer.Count = 1))
+            Dim Answer As ReceiveBufferType = ReceiveBuffer(0)
+            Assert.AreEqual({"[CHECK_ON]", "OK", "127.0.0.1"}, {Answer.Command, Answer.Data, Answer.IP})
+        Finally
+            Release(Server)
+            Server = Nothing
+        End Try
+    End Sub
+
+    <Test>
     Public Sub SentNoteXmlBecomesANewNoteWithTheSendersName()
         Dim Note As New modNote.NoteType
         Note.IDX = "N1"
