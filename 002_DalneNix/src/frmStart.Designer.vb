@@ -222,7 +222,7 @@ Partial Class frmStart
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "DalneNix"
+        Me.Text = "DalneNix5.exe"
         Me.cmuNotifyIcon.ResumeLayout(False)
         Me.ResumeLayout(False)
 

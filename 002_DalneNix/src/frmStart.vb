@@ -219,7 +219,7 @@ Public Class frmStart
 
     Public Sub mnuManagement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuManagement.Click
         Try
-            Call System.Diagnostics.Process.Start(DalnenixConfig.ProgramRunPath & "\DalneNix_Management.exe", "-s -t 1")
+            Call System.Diagnostics.Process.Start(System.IO.Path.Combine(DalnenixConfig.ProgramRunPath, "DalneNix_Management.exe"), "-s -t 1")
         Catch exp As Exception
             Call MsgBox(gtLanguage.Msgbox.ManagementRunError & vbCrLf & vbCrLf & exp.Message, MsgBoxStyle.Exclamation)
         End Try
