@@ -601,7 +601,7 @@ Public Class frmGroup
                 Case "Group"
                     txtInformation.Text = getGroupInformation(e.Node)
                     txtView.BackColor = Color.White
-                    txtView.Rtf = GroupList(getGroupIndex(e.Node.Name)).Memo
+                    txtView.Text = GroupList(getGroupIndex(e.Node.Name)).Memo
                     Exit Sub
                 Case "Note"
                     Nidx = getNoteIndex(e.Node.Name)
@@ -631,12 +631,12 @@ Public Class frmGroup
                 Case "User"
                     txtInformation.Text = getUserInformation(getUserIndex(e.Node.Name))
                     txtView.BackColor = Color.White
-                    txtView.Rtf = UserList(getUserIndex(( _
+                    txtView.Text = UserList(getUserIndex(( _
                                   e.Node.Name))).Memo
                     Exit Sub
                 Case "Schedule"
                     txtView.BackColor = Color.White
-                    txtView.Rtf = ScheduleList(getScheduleIndex(e.Node.Name)).Text
+                    txtView.Text = ScheduleList(getScheduleIndex(e.Node.Name)).Text
             End Select
 
         Catch ex As Exception

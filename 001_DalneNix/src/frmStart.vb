@@ -20,8 +20,8 @@ Public Class frmStart
     End Sub
 
     ''' <summary>
-    ''' Only WM_COPYDATA (&amp;H4A) with dwData 0 is consumed; every other message, including dwData
-    ''' 1 and 2, goes on to the base handler.
+    ''' Only WM_COPYDATA (&amp;H4A) with dwData 0 or 21 (a note the client saved) is consumed; every
+    ''' other message, including dwData 1 and 2, goes on to the base handler.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Dim cpds As New COPYDATASTRUCT
@@ -48,6 +48,12 @@ Public Class frmStart
                             System.Diagnostics.Debug.WriteLine(("1"))
                         Case 2
                             System.Diagnostics.Debug.WriteLine(("2"))
+                        Case 21
+                            ' The client saved note IDX: the group view adds it if new and redraws.
+                            ReDim bm(cpds.cbData - 1)
+                            Marshal.Copy(New IntPtr(cpds.lpData), bm, 0, cpds.cbData)
+                            frmGroup.NoteReLoad(Encoding.Default.GetString(bm))
+                            bRealMesage = True
                         Case Else
                     End Select
 

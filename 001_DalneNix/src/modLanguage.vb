@@ -498,10 +498,10 @@ Module modLanguage
 
         With frmUser
             .lsvUser.Columns(0).Text = gtLanguage.NoteForm.ListUserHead(0)
-            .lsvUser.Columns(1).Text = gtLanguage.NoteForm.ListUserHead(1)
-            .lsvUser.Columns(2).Text = gtLanguage.NoteForm.ListUserHead(2)
-            .lsvUser.Columns(3).Text = gtLanguage.NoteForm.ListUserHead(3)
-            .lsvUser.Columns(4).Text = gtLanguage.NoteForm.ListUserHead(4)
+            .lsvUser.Columns(2).Text = gtLanguage.NoteForm.ListUserHead(1)
+            .lsvUser.Columns(3).Text = gtLanguage.NoteForm.ListUserHead(2)
+            .lsvUser.Columns(4).Text = gtLanguage.NoteForm.ListUserHead(3)
+            .lsvUser.Columns(5).Text = gtLanguage.NoteForm.ListUserHead(4)
         End With
 
         With frmUserEdit
