@@ -312,7 +312,7 @@ Partial Public Class frmNote
     End Sub
 
     'MouseDown************************************************************************************
-    Private Sub labSubject_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles labSubject.DoubleClick
+    Private Sub labSubject_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles labSubject.DoubleClick, picNoteICon.DoubleClick
         If DalnenixConfig.SubjectDoubleClick = 0 Then
             NoteSizeSet()
         Else

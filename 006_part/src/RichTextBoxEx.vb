@@ -50,6 +50,7 @@ Namespace DalneNix
         Private mHiglightColor As RtfColors = RtfColors.AutoColor
         Private WithEvents mPrintDocument As PrintDocument
         Private PrintPosition As Integer
+        Private PendingRtf As String
         Private Shared ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
         ' A bullet made by this control: its mark or number, then a tab, at the start of a paragraph.
         Private Shared ReadOnly BulletMark As New Regex("^(?:[•●◆-]|\(?(?:\d+|[a-zA-Z]{1,2}|[ivxlcdm]+|[IVXLCDM]+)[.)]?\)?)\t")
@@ -258,6 +259,30 @@ Namespace DalneNix
             SelectedRtf = If(ends.Success, rtf.Remove(ends.Index) & "}", rtf)
             [Select](TextLength, 0)
             If ends.Success Then SelectedText = New String(CChar(vbLf), Regex.Matches(ends.Value, "\\par").Count)
+        End Sub
+
+        ''' <summary>
+        ''' The whole text as RTF. Mono drops the formatting of RTF given before the control has a
+        ''' handle, and reads the closing \par as one more empty line (a note would gain a line at each
+        ''' start): there the RTF is given again once the handle exists, without its closing \par.
+        ''' </summary>
+        Public Shadows Property Rtf() As String
+            Get
+                If PendingRtf IsNot Nothing Then Return PendingRtf
+                Return MyBase.Rtf
+            End Get
+            Set(ByVal value As String)
+                If OnMono AndAlso value IsNot Nothing Then value = Regex.Replace(value, "\\par\s*\}\s*$", "}")
+                MyBase.Rtf = value
+                PendingRtf = If(OnMono And Not IsHandleCreated, value, Nothing)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If PendingRtf Is Nothing Then Exit Sub
+            MyBase.Rtf = PendingRtf
+            PendingRtf = Nothing
         End Sub
 
         ''' <summary>The document the text prints on (the note's print, preview and page setup dialogs share it).</summary>
