@@ -263,10 +263,7 @@ Partial Public Class frmNote
         If OpenFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         Try
-            ' The image goes through the clipboard, so whatever the user had copied is replaced by
-            ' it.
-            Clipboard.SetImage(Image.FromFile(OpenFileDialog.FileName))
-            txtText.Paste()
+            txtText.InsertImage(Image.FromFile(OpenFileDialog.FileName))
         Catch e1 As Exception
             MsgBox(e1.Message, vbExclamation)
         End Try
