@@ -344,7 +344,7 @@ Partial Public Class frmNote
         ' cmuFile.Tag holds the path of the stored compressed file. It is expanded into the temp
         ' folder under its displayed name and then opened through Explorer.
         stempFile = DalnenixConfig.ProgramTempPath & mnuTextFileName.Text
-        My.Computer.FileSystem.WriteAllBytes(stempFile, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), True)
+        My.Computer.FileSystem.WriteAllBytes(stempFile, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), False)
         ' The path is wrapped in quotes so names with spaces reach Explorer as one argument.
         Call Shell("explorer """ & stempFile & """", vbNormalFocus)
     End Sub
@@ -353,7 +353,7 @@ Partial Public Class frmNote
         SaveFileDialog.FileName = mnuTextFileName.Text
         If SaveFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
-            My.Computer.FileSystem.WriteAllBytes(SaveFileDialog.FileName, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), True)
+            My.Computer.FileSystem.WriteAllBytes(SaveFileDialog.FileName, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), False)
         Catch e1 As Exception
             MsgBox(e1.Message, vbExclamation)
         End Try
