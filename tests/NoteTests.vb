@@ -1,0 +1,109 @@
+Imports DalneNix
+
+<TestFixture>
+Public Class NoteTests
+    Private Dir, OldDataPath As String
+    Private OldRun As Boolean
+
+    <SetUp>
+    Public Sub SetUp()
+        Dir = Path.Combine(Path.GetTempPath(), "notetest" & System.Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Dir)
+        OldDataPath = DalnenixConfig.ProgramDataPath
+        OldRun = ProgramRun
+        DalnenixConfig.ProgramDataPath = Dir
+        ProgramRun = True
+    End Sub
+
+    <TearDown>
+    Public Sub TearDown()
+        For Each Note As modNote.NoteType In NoteList
+            If Note._Form IsNot Nothing Then Note._Form.Dispose()
+        Next
+        NoteList = New modNote.NoteType() {}
+        ProgramShutDown = False
+        ProgramRun = OldRun
+        DalnenixConfig.ProgramDataPath = OldDataPath
+        Directory.Delete(Dir, True)
+    End Sub
+
+    ' One note, 200 x 150 when open, written to <Dir>\cn1.dat and read back as at a start; its text has a bold word.
+    Private Sub SaveNote(State As modNote.NoteState, Optional NoteReadOnly As Boolean = False)
+        NoteList = New modNote.NoteType(0) {}
+        With NoteList(0)
+            .IDX = "cn1" : .Subject = "note" : .State = State : .NoteReadOnly = NoteReadOnly : .Opacity = 1
+            .SubjectBarShow = True : .Point.Width = 200 : .Point.Height = 150 : .Color = Drawing.Color.Khaki
+            .Text = "{\rtf1{\fonttbl{\f0 DejaVu Sans;}}\f0\fs20 plain \b bold\b0\par}"
+        End With
+        Assert.IsTrue(SaveNoteFile(0))
+        NoteReads(False)
+    End Sub
+
+    ' The note as its file holds it now (saves run on threads).
+    Private Shared Function Saved(Condition As Func(Of modNote.NoteType, Boolean)) As Boolean
+        Dim Till As Date = Now.AddSeconds(5)
+        While Not Condition(NoteRead(0)) AndAlso Now < Till
+            Threading.Thread.Sleep(50)
+        End While
+        Return Condition(NoteRead(0))
+    End Function
+
+    <Test>
+    Public Sub NoteSavedAsIconOpensAsIconWithItsTextAndOpenSize()
+        SaveNote(modNote.NoteState.ICon)
+        NoteShow(0)
+        Dim Form As frmNote = NoteList(0)._NoteForm
+        Assert.AreEqual(CInt(modNote.NoteState.ICon), NoteList(0).State)
+        Assert.AreEqual(19, Form.Height)
+        Assert.Less(Form.Width, 200)
+        Assert.AreEqual(150, NoteList(0).Point.Height)
+        Assert.AreEqual("plain bold", Form.txtText.Text)
+        Form.txtText.Select(6, 4)
+        Assert.IsTrue(Form.txtText.SelectionFont.Bold)
+        Form.txtText.Select(0, 5)
+        Assert.IsFalse(Form.txtText.SelectionFont.Bold)
+    End Sub
+
+    <Test>
+    Public Sub DeletedNoteLosesItsFilesAndItsClosingWindowWritesNoneBack()
+        SaveNote(modNote.NoteState.Normal)
+        NoteList(0).File1.Name = "a.txt"
+        SaveNoteFile(0)
+        File.WriteAllBytes(Path.Combine(Dir, "cn1.fl1"), {1, 2})
+        NoteShow(0)
+        NoteList(0)._NoteForm.txtText.Focus()
+        Assert.IsTrue(NoteDelete(0))
+        Threading.Thread.Sleep(500)
+        Windows.Forms.Application.DoEvents()
+        Assert.AreEqual(CInt(modNote.NoteState.Delete), NoteList(0).State)
+        Assert.IsFalse(File.Exists(Path.Combine(Dir, "cn1.dat")))
+        Assert.IsFalse(File.Exists(Path.Combine(Dir, "cn1.fl1")))
+    End Sub
+
+    <Test>
+    Public Sub ReadOnlyNoteOpensForViewingAndTheMenuMakesItEditableAgain()
+        SaveNote(modNote.NoteState.Normal, True)
+        NoteShow(0)
+        Dim Form As frmNote = NoteList(0)._NoteForm
+        Assert.IsTrue(Form.txtText.ReadOnly)
+        Form.mnuReadOnly.PerformClick()
+        Assert.IsFalse(Form.txtText.ReadOnly)
+        Assert.IsTrue(Saved(Function(Note) Not Note.NoteReadOnly))
+    End Sub
+
+    <Test>
+    Public Sub ClosedNoteStaysClosedButAtExitItStaysOpenWithWhatWasTyped()
+        SaveNote(modNote.NoteState.Normal)
+        NoteShow(0)
+        NoteList(0)._NoteForm.txtText.AppendText(" typed")
+        ProgramShutDown = True
+        NoteList(0)._NoteForm.Close()
+        Assert.AreEqual(CInt(modNote.NoteState.Normal), NoteRead(0).State)
+        StringAssert.Contains("typed", NoteRead(0).Text)
+
+        ProgramShutDown = False
+        NoteShow(0)
+        NoteList(0)._NoteForm.mnuClose.PerformClick()
+        Assert.IsTrue(Saved(Function(Note) Note.State = modNote.NoteState.Close))
+    End Sub
+End Class
