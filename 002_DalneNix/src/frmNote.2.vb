@@ -63,12 +63,13 @@ Partial Public Class frmNote
     Private Sub frmNote_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         If NoteList(nIDX).BackTransparency Then Exit Sub
         Dim c As Color = NoteList(nIDX).Color
+        Dim r As Integer = ClientSize.Width - 1, b As Integer = ClientSize.Height - 1
         Using dark As New Pen(Color.FromArgb(Math.Max(c.R - 80, 0), Math.Max(c.G - 80, 0), Math.Max(c.B - 80, 0))),
               light As New Pen(Color.FromArgb(Math.Min(c.R + 80, 255), Math.Min(c.G + 80, 255), Math.Min(c.B + 80, 255)))
-            e.Graphics.DrawLine(dark, Width - 1, Height - 1, Width - 1, 0)
-            e.Graphics.DrawLine(dark, Width - 1, Height - 1, 0, Height - 1)
-            e.Graphics.DrawLine(light, 0, 0, Width - 1, 0)
-            e.Graphics.DrawLine(light, 0, 0, 0, Height - 1)
+            e.Graphics.DrawLine(dark, r, b, r, 0)
+            e.Graphics.DrawLine(dark, r, b, 0, b)
+            e.Graphics.DrawLine(light, 0, 0, r, 0)
+            e.Graphics.DrawLine(light, 0, 0, 0, b)
         End Using
     End Sub
 #End Region
