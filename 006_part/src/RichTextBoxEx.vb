@@ -251,6 +251,40 @@ Namespace DalneNix
             Return rtf.ToString()
         End Function
 
+        ''' <summary>
+        ''' The box's RTF (on Mono through MonoRtf). Mono also drops the formatting of RTF given before the control has a
+        ''' handle, and reads the closing \par as one more empty line (a note would gain a line at each start): there the
+        ''' RTF is given again once the handle exists, without its closing \par.
+        ''' </summary>
+        Public Shadows Property Rtf() As String
+            Get
+                If PendingRtf IsNot Nothing Then Return PendingRtf
+                Return MonoRtf(MyBase.Rtf)
+            End Get
+            Set(ByVal value As String)
+                If OnMono AndAlso value IsNot Nothing Then value = Regex.Replace(value, "\\par\s*\}\s*$", "}")
+                MyBase.Rtf = value
+                PendingRtf = If(OnMono And Not IsHandleCreated, value, Nothing)
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Mono writes each character of the text above 127 as \' and its code in hex (for 안, \'C548), which no reader
+        ''' takes back: those become \u escapes, found in the order the characters stand in Text.
+        ''' </summary>
+        Private Function MonoRtf(ByVal value As String) As String
+            If Not OnMono Then Return value
+            Dim fixed As New System.Text.StringBuilder, from As Integer = 0
+            For Each ch As Char In Text
+                If AscW(ch) < 128 Then Continue For
+                Dim at As Integer = value.IndexOf("\'" & Hex(AscW(ch)), from, StringComparison.Ordinal)
+                If at < 0 Then Exit For
+                fixed.Append(value, from, at - from).Append(RtfText(ch.ToString()))
+                from = at + 2 + Hex(AscW(ch)).Length
+            Next
+            Return fixed.Append(value, from, value.Length - from).ToString()
+        End Function
+
         ''' <summary>Adds a piece of RTF (e.g. another box's Rtf) at the end.</summary>
         Public Sub AppendRtf(ByVal rtf As String)
             ' Mono keeps a closing \par as a bare character of the last line: the paragraph ends go in as line breaks.
@@ -260,23 +294,6 @@ Namespace DalneNix
             [Select](TextLength, 0)
             If ends.Success Then SelectedText = New String(CChar(vbLf), Regex.Matches(ends.Value, "\\par").Count)
         End Sub
-
-        ''' <summary>
-        ''' The whole text as RTF. Mono drops the formatting of RTF given before the control has a
-        ''' handle, and reads the closing \par as one more empty line (a note would gain a line at each
-        ''' start): there the RTF is given again once the handle exists, without its closing \par.
-        ''' </summary>
-        Public Shadows Property Rtf() As String
-            Get
-                If PendingRtf IsNot Nothing Then Return PendingRtf
-                Return MyBase.Rtf
-            End Get
-            Set(ByVal value As String)
-                If OnMono AndAlso value IsNot Nothing Then value = Regex.Replace(value, "\\par\s*\}\s*$", "}")
-                MyBase.Rtf = value
-                PendingRtf = If(OnMono And Not IsHandleCreated, value, Nothing)
-            End Set
-        End Property
 
         Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
             MyBase.OnHandleCreated(e)
