@@ -263,10 +263,7 @@ Partial Public Class frmNote
         If OpenFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         Try
-            ' The image goes through the clipboard, so whatever the user had copied is replaced by
-            ' it.
-            Clipboard.SetImage(Image.FromFile(OpenFileDialog.FileName))
-            txtText.Paste()
+            txtText.InsertImage(Image.FromFile(OpenFileDialog.FileName))
         Catch e1 As Exception
             MsgBox(e1.Message, vbExclamation)
         End Try
@@ -347,7 +344,7 @@ Partial Public Class frmNote
         ' cmuFile.Tag holds the path of the stored compressed file. It is expanded into the temp
         ' folder under its displayed name and then opened through Explorer.
         stempFile = DalnenixConfig.ProgramTempPath & mnuTextFileName.Text
-        My.Computer.FileSystem.WriteAllBytes(stempFile, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), True)
+        My.Computer.FileSystem.WriteAllBytes(stempFile, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), False)
         ' The path is wrapped in quotes so names with spaces reach Explorer as one argument.
         Call Shell("explorer """ & stempFile & """", vbNormalFocus)
     End Sub
@@ -356,7 +353,7 @@ Partial Public Class frmNote
         SaveFileDialog.FileName = mnuTextFileName.Text
         If SaveFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
-            My.Computer.FileSystem.WriteAllBytes(SaveFileDialog.FileName, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), True)
+            My.Computer.FileSystem.WriteAllBytes(SaveFileDialog.FileName, modFunction.DeCompression(My.Computer.FileSystem.ReadAllBytes(cmuFile.Tag)), False)
         Catch e1 As Exception
             MsgBox(e1.Message, vbExclamation)
         End Try
@@ -424,7 +421,7 @@ Partial Public Class frmNote
     End Sub
 
 #Region "----- Schedule -----------------------------------------------------------"
-    Private Sub mnuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSchedule2.Click
+    Private Sub mnuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSchedule.Click, mnuSchedule2.Click
         ' When the schedule menu already lists items, a click more than one second after the last
         ' recorded one only stores the time and returns. The editor opens only on a second click
         ' within that second. With no items, it opens at once.

@@ -203,10 +203,10 @@ Partial Public Class frmNote
     Sub setScheduleSave()
         ' The whole schedule list is written before the note's menus are rebuilt from it.
         FileXMLSave(DalnenixConfig.ProgramDataPath & "\Schedule.cnf", ScheduleToXML())
+        mnuSchedule.DropDownItems.Clear()
+        mnuSchedule2.DropDownItems.Clear()
         If NoteScheduleLink(NoteList(nIDX).IDX) Then
             picSchedule.Visible = True
-            mnuSchedule.DropDownItems.Clear()
-            mnuSchedule2.DropDownItems.Clear()
             For i As Integer = 0 To ScheduleList.Length - 1
                 If ScheduleList(i).NoteIDX = NoteList(nIDX).IDX Then
                     mnuSchedule.DropDownItems.Add(ScheduleList(i).Subject, My.Resources.sSchedule)
@@ -312,7 +312,7 @@ Partial Public Class frmNote
     End Sub
 
     'MouseDown************************************************************************************
-    Private Sub labSubject_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles labSubject.DoubleClick
+    Private Sub labSubject_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles labSubject.DoubleClick, picNoteICon.DoubleClick
         If DalnenixConfig.SubjectDoubleClick = 0 Then
             NoteSizeSet()
         Else

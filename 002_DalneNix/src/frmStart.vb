@@ -219,7 +219,7 @@ Public Class frmStart
 
     Public Sub mnuManagement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuManagement.Click
         Try
-            Call System.Diagnostics.Process.Start(DalnenixConfig.ProgramRunPath & "\DalneNix_Management.exe", "-s -t 1")
+            Call System.Diagnostics.Process.Start(System.IO.Path.Combine(DalnenixConfig.ProgramRunPath, "DalneNix_Management.exe"), "-s -t 1")
         Catch exp As Exception
             Call MsgBox(gtLanguage.Msgbox.ManagementRunError & vbCrLf & vbCrLf & exp.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -361,7 +361,7 @@ Public Class frmStart
                             myStream.Close()
                         End If
                         Dim file As New System.IO.FileInfo(savePath)
-                        If sendData.Seek = 0 And file.Length = sendData.Seek Then
+                        If file.Length = sendData.Seek Then
                             Call My.Computer.FileSystem.WriteAllBytes(savePath, sendData.Data, True)
                         End If
                     End If
@@ -618,10 +618,15 @@ Public Class frmStart
 
     End Sub
 
+    Private ScheduleMinute As String = ""
     Private Sub timSchedule_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timSchedule.Tick
         Dim i As Integer
+        ' The timer ticks twice a minute; each minute's alarms go off once.
+        Dim sNow As DateTime = Now
+        If ScheduleMinute = Format(sNow, "yyyyMMddHHmm") Then Exit Sub
+        ScheduleMinute = Format(sNow, "yyyyMMddHHmm")
         For i = 0 To ScheduleList.Length - 1
-            If getScheduleFlag(i, Now) = True Then
+            If getScheduleFlag(i, sNow) = True Then
                 Select Case ScheduleList(i).Command
                     Case 0
                         Dim msg As New dlgAlarmMsg
