@@ -213,6 +213,7 @@ Public Class frmNoteList
                 ' Only notes with state below 1 are opened.
                 If NoteList(idx).State < 1 Then
                     NoteShow(idx)
+                    NoteList(idx).State = 1
                 End If
             Next
         Catch ex As Exception
@@ -231,6 +232,7 @@ Public Class frmNoteList
                         ' notes are still processed.
                         NoteList(idx)._Form.Close()
                         NoteList(idx).State = 0
+                        SaveNoteFile(idx)
                     Catch ex As Exception
                     End Try
                 End If
