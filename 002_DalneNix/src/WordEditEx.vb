@@ -2,7 +2,7 @@ Namespace Global.WordEditEx
 
     ''' <summary>
     ''' Rich text editor box (the program's RichTextBoxEx) with an optional tool bar: setExpandControl shows the font, colour
-    ''' and style buttons, setFileControl the open and save buttons. The editor's TextChanged and
+    ''' and style buttons (setFileControl is kept; every form turns it off). The editor's TextChanged and
     ''' KeyDown come out as this control's own events.
     ''' </summary>
     Public Class WordEditEx
@@ -11,9 +11,7 @@ Namespace Global.WordEditEx
         Private WithEvents _Editor As New DalneNix.RichTextBoxEx
         Private _Tools As New ToolStrip
         Private _ExpandItems() As ToolStripItem
-        Private _FileItems() As ToolStripItem
         Private _setExpandControl As Boolean = False
-        Private _setFileControl As Boolean = False
 
         ''' <summary>Spaces the Tab key puts in; 0 keeps a real tab.</summary>
         Public Property TabSpace As Integer = 0
@@ -30,11 +28,7 @@ Namespace Global.WordEditEx
                 New ToolStripButton("B", Nothing, Sub() ToggleStyle(FontStyle.Bold)) With {.ToolTipText = "Bold"},
                 New ToolStripButton("I", Nothing, Sub() ToggleStyle(FontStyle.Italic)) With {.ToolTipText = "Italic"},
                 New ToolStripButton("U", Nothing, Sub() ToggleStyle(FontStyle.Underline)) With {.ToolTipText = "Underline"}}
-            _FileItems = New ToolStripItem() {
-                New ToolStripButton("Open", Nothing, AddressOf Open_Click),
-                New ToolStripButton("Save", Nothing, AddressOf Save_Click)}
             _Tools.Items.AddRange(_ExpandItems)
-            _Tools.Items.AddRange(_FileItems)
             Me.Controls.Add(_Editor)
             Me.Controls.Add(_Tools)
             ShowTools()
@@ -98,24 +92,10 @@ Namespace Global.WordEditEx
             End Set
         End Property
 
-        Public Property setFileControl() As Boolean
-            Get
-                Return _setFileControl
-            End Get
-            Set(ByVal value As Boolean)
-                _setFileControl = value
-                ShowTools()
-            End Set
-        End Property
+        Public Property setFileControl As Boolean
 
         Private Sub ShowTools()
-            For Each item As ToolStripItem In _ExpandItems
-                item.Visible = _setExpandControl
-            Next
-            For Each item As ToolStripItem In _FileItems
-                item.Visible = _setFileControl
-            Next
-            _Tools.Visible = _setExpandControl Or _setFileControl
+            _Tools.Visible = _setExpandControl
         End Sub
 
         Private Sub ToggleStyle(ByVal style As FontStyle)
@@ -135,24 +115,6 @@ Namespace Global.WordEditEx
             Using dlg As New ColorDialog
                 dlg.Color = _Editor.SelectionColor
                 If dlg.ShowDialog(Me) = DialogResult.OK Then _Editor.SelectionColor = dlg.Color
-            End Using
-        End Sub
-
-        Private Sub Open_Click(ByVal sender As Object, ByVal e As EventArgs)
-            Using dlg As New OpenFileDialog
-                dlg.Filter = "Rich Text(*.rtf)|*.rtf|Text(*.txt)|*.txt"
-                If dlg.ShowDialog(Me) = DialogResult.OK Then
-                    _Editor.LoadFile(dlg.FileName, If(dlg.FilterIndex = 1, RichTextBoxStreamType.RichText, RichTextBoxStreamType.PlainText))
-                End If
-            End Using
-        End Sub
-
-        Private Sub Save_Click(ByVal sender As Object, ByVal e As EventArgs)
-            Using dlg As New SaveFileDialog
-                dlg.Filter = "Rich Text(*.rtf)|*.rtf|Text(*.txt)|*.txt"
-                If dlg.ShowDialog(Me) = DialogResult.OK Then
-                    _Editor.SaveFile(dlg.FileName, If(dlg.FilterIndex = 1, RichTextBoxStreamType.RichText, RichTextBoxStreamType.PlainText))
-                End If
             End Using
         End Sub
 
