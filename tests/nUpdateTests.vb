@@ -103,4 +103,24 @@ Public Class nUpdateTests
             CollectionAssert.AreEqual({False, True}, f.UpdateFile.Select(Function(u) u.UpdateChk).ToArray)
         End Using
     End Sub
+
+    ' A program run from a file that is to be replaced is stopped first; Mono runs it as mono-sgen, so it is found by
+    ' its command line. The copy started here waits for an update.xml that a silent listener never sends.
+    <Test>
+    Public Sub RunningProgramOfAnUpdatedFileIsStopped()
+        Dim Silent As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Silent.Start()
+        File.Copy(GetType(frmMain).Assembly.Location, Path.Combine(App, "running.exe"))
+        WriteUpdateXml(FileEntry("running.exe", 1, "", "2001-01-01"))
+        Using Running As Process = Process.Start("mono", """" & Path.Combine(App, "running.exe") & """ http://127.0.0.1:" &
+                                                 CType(Silent.LocalEndpoint, Net.IPEndPoint).Port & "/update.xml")
+            Threading.Thread.Sleep(2000)
+            Assert.IsFalse(Running.HasExited)
+            Using f As frmMain = NewUpdater()
+                Invoke(f, "UpdateProcessKill")
+            End Using
+            Assert.IsTrue(Running.WaitForExit(5000))
+        End Using
+        Silent.Stop()
+    End Sub
 End Class

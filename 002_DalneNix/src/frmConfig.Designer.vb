@@ -2218,7 +2218,7 @@ Partial Class frmConfig
         Me.grpLogin.TabIndex = 72
         Me.grpLogin.TabStop = False
         Me.grpLogin.Text = "계정관리"
-        Me.grpLogin.Visible = False
+        Me.grpLogin.Visible = True
         '
         'btnFindUser
         '

@@ -601,7 +601,8 @@ Public Class frmStart
         If UpdateCNT > 0 Then
             Dim t As Integer = MsgBox(gtLanguage.Msgbox.NewVersionUpdate & vbCrLf & vbCrLf, MsgBoxStyle.Information Or MsgBoxStyle.YesNo)
             If t = MsgBoxResult.Yes Then
-                NotifyIcon.Visible = False
+                ' The check runs on its own thread; Mono hides a tray icon only from the thread that owns it.
+                Invoke(Sub() NotifyIcon.Visible = False)
                 Try
                     System.IO.File.Copy(My.Application.Info.DirectoryPath & "\nUpdate.exe", My.Application.Info.DirectoryPath & "\tmp.exe", True)
                     Call Shell(My.Application.Info.DirectoryPath & "\tmp.exe " & UpdateServer, AppWinStyle.NormalFocus)

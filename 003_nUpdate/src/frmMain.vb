@@ -270,6 +270,10 @@ Public Class frmMain
             End If
 
             tmp2 = Process.GetProcessesByName(tmp1)
+            ' Mono runs every program as mono-sgen, with the program's file in its command line.
+            If tmp2.Length = 0 And Type.GetType("Mono.Runtime") IsNot Nothing Then
+                tmp2 = Array.FindAll(Process.GetProcessesByName("mono-sgen"), Function(p) IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(UpdateFile(i).FileName))
+            End If
 
             If tmp2.Length > 0 Then
                 For ii = 0 To tmp2.Length - 1
@@ -411,7 +415,8 @@ Public Class frmMain
         timRun.Stop()
         My.Application.DoEvents()
 
-        Shell(UpdateInfo.RunFile, AppWinStyle.NormalFocus, False, -1)
+        ' Named from the program folder: Mono, unlike Windows, looks for a bare file name only on the PATH.
+        Shell(IO.Path.Combine(ProgramRunPath, UpdateInfo.RunFile), AppWinStyle.NormalFocus, False, -1)
         End
     End Sub
 
