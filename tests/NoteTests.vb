@@ -106,4 +106,20 @@ Public Class NoteTests
         NoteList(0)._NoteForm.mnuClose.PerformClick()
         Assert.IsTrue(Saved(Function(Note) Note.State = modNote.NoteState.Close))
     End Sub
+
+    <Test>
+    Public Sub ClosedNoteOpenedAtTheCentreFromTheListIsSavedOpenThere()
+        SaveNote(modNote.NoteState.Close)
+        Using List As New frmNoteList
+            List.Show()
+            GetType(frmNoteList).GetMethod("setList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(List, {""})
+            List.lsvNote.Items("cn1").Selected = True
+            List.mnuOpenCenter.PerformClick()
+            Dim Left As Integer = Screen.PrimaryScreen.WorkingArea.Width / 2 - 100
+            Assert.AreEqual(Left, NoteList(0)._NoteForm.Left)
+            Assert.AreEqual(Drawing.Color.DarkBlue, List.lsvNote.Items("cn1").ForeColor)
+            Assert.AreEqual(CInt(modNote.NoteState.Normal), NoteRead(0).State)
+            Assert.AreEqual(Left, NoteRead(0).Point.Left)
+        End Using
+    End Sub
 End Class

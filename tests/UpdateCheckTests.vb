@@ -12,7 +12,8 @@ Public Class UpdateCheckTests
     Public Sub SetUp()
         App = Path.Combine(Path.GetTempPath(), "updatecheck" & System.Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(App)
-        File.WriteAllText(Path.Combine(App, "readme.txt"), "0123456789")
+        Directory.CreateDirectory(Path.Combine(App, "Language"))
+        File.WriteAllText(Path.Combine(App, "Language", "readme.txt"), "0123456789")
         DalnenixConfig.ProgramRunPath = App
         DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
         DalnenixConfig.LanguageFile = "Korean.xml"
@@ -24,12 +25,12 @@ Public Class UpdateCheckTests
         Directory.Delete(App, True)
     End Sub
 
-    ' Runs the check as the tray menu does against an update.xml listing readme.txt (no Version: its length less one
-    ' is compared with Size, its time with Date) and returns what the check said.
+    ' Runs the check as the tray menu does against an update.xml listing Language\readme.txt (no Version: its length
+    ' less one is compared with Size, its time with Date) and returns what the check said.
     Private Function CheckForUpdates(Size As Long) As String
         File.WriteAllText(Path.Combine(App, "update.xml"),
             "<?xml version=""1.0"" encoding=""utf-8""?><nUpdate><Info><ProgramName>DalneNix</ProgramName></Info><Files>" &
-            "<File Name=""readme.txt"" Size=""" & Size & """ Version="""" Date=""2001-01-01"" ServerPath=""/files"" InstallPath=""%AppPath%"" />" &
+            "<File Name=""readme.txt"" Size=""" & Size & """ Version="""" Date=""2001-01-01"" ServerPath=""/files"" InstallPath=""%AppPath%\Language"" />" &
             "</Files></nUpdate>")
         DalnenixConfig.UpdateServer = New Uri(Path.Combine(App, "update.xml")).AbsoluteUri
         Using f As New frmStart

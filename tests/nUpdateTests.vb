@@ -29,9 +29,9 @@ Public Class nUpdateTests
             String.Join("", Files) & "</Files></nUpdate>")
     End Sub
 
-    Private Shared Function FileEntry(Name As String, Size As Long, Version As String, CreateDate As String) As String
+    Private Shared Function FileEntry(Name As String, Size As Long, Version As String, CreateDate As String, Optional Folder As String = "") As String
         Return "<File Name=""" & Name & """ Size=""" & Size & """ Version=""" & Version & """ Date=""" & CreateDate &
-               """ ServerPath=""/files"" InstallPath=""%AppPath%"" />"
+               """ ServerPath=""/files"" InstallPath=""%AppPath%" & Folder & """ />"
     End Function
 
     ' A frmMain pointed at this update.xml and this program folder, with the update information read.
@@ -48,14 +48,15 @@ Public Class nUpdateTests
     End Sub
 
     <Test>
-    Public Sub ChangedFileIsDownloadedUnpackedAndInstalledThenLatestVersion()
+    Public Sub ChangedFileIsDownloadedUnpackedAndInstalledIntoItsFolderThenLatestVersion()
         Dim NewText As Byte() = Text.Encoding.UTF8.GetBytes("readme, version 2")
         Using Zip As New FileStream(Path.Combine(Server, "files", "readme.txt.zip"), FileMode.Create),
               Gz As New GZipStream(Zip, CompressionMode.Compress)
             Gz.Write(NewText, 0, NewText.Length)
         End Using
-        File.WriteAllText(Path.Combine(App, "readme.txt"), "readme, v1")
-        WriteUpdateXml(FileEntry("readme.txt", NewText.Length - 1, "", "2001-01-01"))
+        Directory.CreateDirectory(Path.Combine(App, "Language"))
+        File.WriteAllText(Path.Combine(App, "Language", "readme.txt"), "readme, v1")
+        WriteUpdateXml(FileEntry("readme.txt", NewText.Length - 1, "", "2001-01-01", "\Language"))
 
         Using f As frmMain = NewUpdater()
             Invoke(f, "TimStart_Tick", Nothing, EventArgs.Empty)
@@ -64,8 +65,8 @@ Public Class nUpdateTests
             Invoke(f, "btnNext_Click", Nothing, EventArgs.Empty)
             Assert.AreEqual(100, f.UpdateFile(0).ListProgressBar.Value)
         End Using
-        CollectionAssert.AreEqual(NewText, File.ReadAllBytes(Path.Combine(App, "readme.txt")))
-        Assert.IsFalse(Directory.Exists(Path.Combine(App, "UpdateApp")))
+        CollectionAssert.AreEqual(NewText, File.ReadAllBytes(Path.Combine(App, "Language", "readme.txt")))
+        Assert.IsFalse(Directory.Exists(Path.Combine(App, "UpdateApp", "Language")))
 
         Using f As frmMain = NewUpdater()
             Invoke(f, "TimStart_Tick", Nothing, EventArgs.Empty)

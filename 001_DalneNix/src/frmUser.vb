@@ -97,7 +97,6 @@ Public Class frmUser
                 lsvUser.Items(sIDX).SubItems.Add(getGroupName(UserList(ReadKey).Group))
                 lsvUser.Items(sIDX).SubItems.Add(UserList(ReadKey).IP)
 
-                ' States 0 and 1 show the same text and differ only in colour.
                 Select Case UserList(ReadKey).State
 
                     Case -1
@@ -105,7 +104,7 @@ Public Class frmUser
                         lsvUser.Items(sIDX).ForeColor = Color.Black
 
                     Case 0
-                        sConnectState = gtLanguage.NoteForm.UserStage_Connect
+                        sConnectState = gtLanguage.NoteForm.UserStage_DisConnect
                         lsvUser.Items(sIDX).ForeColor = Color.DarkRed
 
                     Case 1

@@ -290,13 +290,15 @@ Public Class frmNoteList
                 Else
                     NoteList(idx).Point.Left = My.Computer.Screen.WorkingArea.Width / 2 - NoteList(idx).Point.Width / 2
                     NoteList(idx).Point.Top = My.Computer.Screen.WorkingArea.Height / 2 - NoteList(idx).Point.Height / 2
-                    ' The state is set to 1 before NoteShow runs.
+                    ' NoteShow rereads the note from its file, so the centred position and state 1 are saved first.
                     NoteList(idx).State = 1
+                    SaveNoteFile(idx)
                     NoteShow(idx)
                 End If
             Next
         Catch ex As Exception
         End Try
+        setList()
     End Sub
 #End Region
 

@@ -554,10 +554,10 @@ Public Class frmStart
             Dim item As String
             item = tmp
 
-            item = Replace(LCase(item), LCase("%AppPath%"), DalnenixConfig.ProgramRunPath, 1)
-            item = Replace(LCase(item), LCase("%TempPath%"), System.IO.Path.GetTempPath())
-            item = Replace(LCase(item), LCase("%SystemPath%"), Winpath.FullName & "\System32")
-            item = Replace(LCase(item), LCase("%WinPath%"), Winpath.FullName)
+            item = Replace(item, "%AppPath%", DalnenixConfig.ProgramRunPath, 1, -1, CompareMethod.Text)
+            item = Replace(item, "%TempPath%", System.IO.Path.GetTempPath(), 1, -1, CompareMethod.Text)
+            item = Replace(item, "%SystemPath%", Winpath.FullName & "\System32", 1, -1, CompareMethod.Text)
+            item = Replace(item, "%WinPath%", Winpath.FullName, 1, -1, CompareMethod.Text)
             UpdateFile(loop1).InstallPath = item
             Dim KeyCode As String = tmp
 

@@ -182,10 +182,10 @@ Public Class frmMain
             Dim tmp2 As String = tmp
 
             ' 변수 치환
-            tmp = Replace(LCase(tmp), LCase("%AppPath%"), ProgramRunPath)
-            tmp = Replace(LCase(tmp), LCase("%TempPath%"), System.IO.Path.GetTempPath)
-            tmp = Replace(LCase(tmp), LCase("%SystemPath%"), WinInfo.FullName & "\System32")
-            tmp = Replace(LCase(tmp), LCase("%WinPath%"), WinInfo.FullName)
+            tmp = Replace(tmp, "%AppPath%", ProgramRunPath, 1, -1, CompareMethod.Text)
+            tmp = Replace(tmp, "%TempPath%", System.IO.Path.GetTempPath, 1, -1, CompareMethod.Text)
+            tmp = Replace(tmp, "%SystemPath%", WinInfo.FullName & "\System32", 1, -1, CompareMethod.Text)
+            tmp = Replace(tmp, "%WinPath%", WinInfo.FullName, 1, -1, CompareMethod.Text)
             UpdateFile(i).InstallPath = tmp
 
             ' 업데이트 폴더 경로 설정
@@ -318,7 +318,6 @@ Public Class frmMain
         For i = 0 To UpdateFile.Length - 1
             If UpdateFile(i).UpdateChk = True Then
                 labMsg.Text = "> " & UpdateFile(i).FileName
-                FileCount = FileCount + 1
                 prbMain.Text = (FileCount + 1) & " / " & UpdateCount
                 My.Application.DoEvents()
                 If System.IO.Directory.Exists(UpdateFile(i).UpdatePath) = False Then
@@ -337,6 +336,7 @@ Public Class frmMain
                 down.DownLoad(UpdateInfo.Server & UpdateFile(i).ServerPath & "/" & UpdateFile(i).FileName & ".zip", _
                                 UpdateFile(i).UpdatePath & "\" & UpdateFile(i).FileName & ".zip", UpdateFile(i).ListProgressBar, labSpeed, UpdateFile(i).ListLabel, "P")
                 prbMain.Value = 100 / UpdateCount * (FileCount + 1)
+                FileCount = FileCount + 1
 
             End If
         Next
@@ -346,6 +346,7 @@ Public Class frmMain
         labUpdateMsg.Text = "파일 업데이트중..."
         prbMain.BarColor = Color.Blue
         prbMain.Value = 0
+        FileCount = 0
 
         For i = 0 To UpdateFile.Length - 1
             l4.BackColor = Color.CornflowerBlue
@@ -384,6 +385,7 @@ Public Class frmMain
                 End If
 
                 prbMain.Value = 100 / UpdateCount * (FileCount + 1)
+                FileCount = FileCount + 1
             End If
         Next
 
