@@ -55,6 +55,33 @@ Public Class AlarmTests
         Assert.IsFalse(Due(4, "2024-03-15 09:30", Snoozed:="2024-03-15 09:40:12"))
     End Sub
 
+    ' A shut-down alarm's dialog counts down on its own timer and then runs its command once (the ShutDown stand-in
+    ' beside the tests, found in the current folder); a tick after it that threw would fail the test through DoEvents.
+    <Test>
+    Public Sub ShutDownAlarmRunsItsCommandOnceWhenItsCountdownEnds()
+        Dim Folder As String = TestContext.CurrentContext.TestDirectory
+        Dim SavedFolder As String = Environment.CurrentDirectory
+        File.Delete(Path.Combine(Folder, "ShutDown.log"))
+        ScheduleList = {New ScheduleType With {.Command = 3, .PopupWaitTime = 1}}
+        Environment.CurrentDirectory = Folder
+        Try
+            Using Dialog As New dlgSystemOff
+                Dialog.aIDX = 0
+                Dialog.Show()
+                Dim Till As Date = Now.AddSeconds(3.5)
+                While Now < Till
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                End While
+            End Using
+        Finally
+            Environment.CurrentDirectory = SavedFolder
+        End Try
+        Dim Lines() As String = File.ReadAllLines(Path.Combine(Folder, "ShutDown.log"))
+        Assert.AreEqual(1, Lines.Length)
+        StringAssert.EndsWith(" -s -t 1", Lines(0))
+    End Sub
+
     <Test>
     Public Sub LunarDatesConvertBothWaysAroundALeapMonth()
         ' Lunar 2023 has a leap 2nd month: 1-1 is 2023-01-22, 2-1 is 2023-02-20, leap 2-1 is 2023-03-22, 3-1 is 2023-04-20.

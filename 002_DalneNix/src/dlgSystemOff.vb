@@ -35,6 +35,7 @@ Public Class dlgSystemOff
         prbTime.Value = prbTime.Value - 1
         '◇프로그래스바가 거의 다되면 종료
         If prbTime.Value < 1 Then
+            timScheduleWait.Stop()
             Select Case ScheduleList(aIDX).Command
                 Case 2
                     ' The -t 1 argument gives a one-second delay; -l logs off and -s shuts down.
