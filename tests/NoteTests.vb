@@ -49,7 +49,7 @@ Public Class NoteTests
     End Function
 
     <Test>
-    Public Sub NoteSavedAsIconOpensAsIconWithItsTextAndOpenSize()
+    Public Sub NoteSavedAsIconOpensAsIconWithItsTextAndOpenSizeAndItsIconOpensIt()
         SaveNote(modNote.NoteState.ICon)
         NoteShow(0)
         Dim Form As frmNote = NoteList(0)._NoteForm
@@ -62,6 +62,16 @@ Public Class NoteTests
         Assert.IsTrue(Form.txtText.SelectionFont.Bold)
         Form.txtText.Select(0, 5)
         Assert.IsFalse(Form.txtText.SelectionFont.Bold)
+
+        ' The note has no icon of its own: while it is one, the designer's picture is shown to double-click.
+        Assert.IsTrue(Form.picNoteICon.Visible)
+        Dim SavedSetting As Integer = DalnenixConfig.SubjectDoubleClick
+        DalnenixConfig.SubjectDoubleClick = 1
+        GetType(frmNote).GetMethod("labSubject_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, {Form.picNoteICon, EventArgs.Empty})
+        DalnenixConfig.SubjectDoubleClick = SavedSetting
+        Assert.AreEqual(CInt(modNote.NoteState.Normal), NoteList(0).State)
+        Assert.AreEqual(150, Form.Height)
+        Assert.IsFalse(Form.picNoteICon.Visible)
     End Sub
 
     <Test>

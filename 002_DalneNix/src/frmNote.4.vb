@@ -323,13 +323,16 @@ Partial Public Class frmNote
     ''' <summary>
     ''' Shrinks the note to the icon at the head of its title bar (State 3), or opens it again when
     ''' it already is one. An open note is first collapsed by NoteSizeSet, which keeps its bounds.
+    ''' While it is an icon, its icon box (the designer's picture where it has none) opens it on a double-click.
     ''' </summary>
     Private Sub mnuNoteSizeIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNoteSizeIcon.Click, mnuNoteSizeIcon2.Click
         Dim nState As Integer = NoteList(nIDX).State
         MenuClickReSize = True
         If nState <> 2 Then NoteSizeSet()
         MenuClickReSize = False
+        If NoteList(nIDX).State = 1 Then picNoteICon.Visible = NoteList(nIDX).NoteICon <> ""
         If nState = 3 Or NoteList(nIDX).State <> 2 Then Exit Sub
+        picNoteICon.Visible = True
         Width = picNoteICon.Width + Padding.Horizontal
         NoteList(nIDX).State = 3
         mnuNoteSizeIcon.Checked = True
