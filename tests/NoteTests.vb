@@ -69,9 +69,9 @@ Public Class NoteTests
         DalnenixConfig.SubjectDoubleClick = 1
         GetType(frmNote).GetMethod("labSubject_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, {Form.picNoteICon, EventArgs.Empty})
         DalnenixConfig.SubjectDoubleClick = SavedSetting
-        Assert.AreEqual(CInt(modNote.NoteState.Normal), NoteList(0).State)
         Assert.AreEqual(150, Form.Height)
         Assert.IsFalse(Form.picNoteICon.Visible)
+        Assert.IsTrue(Saved(Function(Note) Note.State = modNote.NoteState.Normal))
     End Sub
 
     <Test>
