@@ -221,4 +221,37 @@ Public Class NetworkTests
             IO.Directory.Delete(Folder, True)
         End Try
     End Sub
+
+    ' 10 MB: frmStart's timer writes the chunks while the listener's threads still add them to the same buffer.
+    <Test>
+    Public Sub LargeFileArrivesWholeWhileTheTimerWritesItsChunks()
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "NetworkTests" & System.Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(Folder & "/out")
+        Dim Bytes(9999999) As Byte
+        Call New Random(7).NextBytes(Bytes)
+        IO.File.WriteAllBytes(Folder & "/big.bin", Bytes)
+        DalnenixConfig.DownloadPath = Folder & "/out"
+        SendFileList = {New SendFileType With {.FileName = "big.bin", .FullName = Folder & "/big.bin", .Size = Bytes.Length,
+                                               .State = "SEND", .UserIP = "127.0.0.1", .UserName = "tester", .StartTime = Now}}
+        ServerFile = Listen(7611)
+        Dim Sender As New frmSendFile
+        Try
+            Sender.Show()
+            Sender.setList()
+            Start.timProcess.Start()
+            ' The end frame's message box is answered.
+            Answer(Sub()
+                       Sender.Button1.PerformClick()
+                       WaitFor(Function() IO.File.Exists(Folder & "/out/big.bin") AndAlso New IO.FileInfo(Folder & "/out/big.bin").Length = Bytes.Length)
+                       Start.timProcess.Stop()
+                   End Sub, DialogResult.OK)
+            Assert.IsTrue(Bytes.SequenceEqual(IO.File.ReadAllBytes(Folder & "/out/big.bin")))
+        Finally
+            Sender.Close()
+            Release(ServerFile)
+            ServerFile = Nothing
+            SendFileList = {}
+            IO.Directory.Delete(Folder, True)
+        End Try
+    End Sub
 End Class

@@ -15,7 +15,7 @@ Module modDalneNix
         Dim Command As String
         Dim Data As String
     End Structure
-    Public ReceiveBuffer As New ArrayList
+    Public ReceiveBuffer As ArrayList = ArrayList.Synchronized(New ArrayList)
 
     Structure SendMessageFormType
         Dim Name As String

@@ -32,7 +32,7 @@ Module modSendFile
     Dim _FileName As String
     Dim ReceiveFileFrom As Object
     Public FileReceive As ReceiveInfoType
-    Public FileReceiveBuffer As New ArrayList
+    Public FileReceiveBuffer As ArrayList = ArrayList.Synchronized(New ArrayList)
 
     Public Sub ServerFile_ReceiveData(ByVal sender As Object, ByVal SendIP As String, ByVal Data() As Byte, ByVal Size As Integer) Handles ServerFile.OnReceiveData
         Dim n As Long
