@@ -175,20 +175,33 @@ Public Class NetworkTests
         End Try
     End Sub
 
-    <Test>
-    Public Sub FileGoesInChunksWithAnEndFrameAndArrivesByteForByte()
+    ' A file of Size random bytes listed to be sent to this machine, with the client's listener on 7611 running; Act gets
+    ' the file window, the bytes and the path the file is received at. All is released afterwards.
+    Private Sub WithFileToSend(Size As Integer, Act As Action(Of frmSendFile, Byte(), String))
         Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "NetworkTests" & System.Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(Folder & "/out")
-        Dim Source As String = Folder & "/report.bin"
-        Dim Bytes(2999) As Byte
+        Dim Bytes(Size - 1) As Byte
         Call New Random(7).NextBytes(Bytes)
-        IO.File.WriteAllBytes(Source, Bytes)
+        IO.File.WriteAllBytes(Folder & "/report.bin", Bytes)
         DalnenixConfig.DownloadPath = Folder & "/out"
-        SendFileList = {New SendFileType With {.FileName = "report.bin", .FullName = Source, .Size = Bytes.Length,
+        SendFileList = {New SendFileType With {.FileName = "report.bin", .FullName = Folder & "/report.bin", .Size = Bytes.Length,
                                                .State = "SEND", .UserIP = "127.0.0.1", .UserName = "tester", .StartTime = Now}}
         ServerFile = Listen(7611)
         Dim Sender As New frmSendFile
         Try
+            Act(Sender, Bytes, Folder & "/out/report.bin")
+        Finally
+            Sender.Close()
+            Release(ServerFile)
+            ServerFile = Nothing
+            SendFileList = {}
+            IO.Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub FileGoesInChunksWithAnEndFrameAndArrivesByteForByte()
+        WithFileToSend(3000, Sub(Sender, Bytes, Received)
             Using Client As New TcpClient("127.0.0.1", 7611)
                 Client.GetStream.Write(Sender.getSendByte(140, "SAVE"), 0, 140)
             End Using
@@ -212,46 +225,24 @@ Public Class NetworkTests
                 FileReceiveBuffer.Add(Frame)
             Next
             Process()
-            CollectionAssert.AreEqual(Bytes, IO.File.ReadAllBytes(Folder & "/out/report.bin"))
-        Finally
-            Sender.Close()
-            Release(ServerFile)
-            ServerFile = Nothing
-            SendFileList = {}
-            IO.Directory.Delete(Folder, True)
-        End Try
+            CollectionAssert.AreEqual(Bytes, IO.File.ReadAllBytes(Received))
+        End Sub)
     End Sub
 
     ' 10 MB: frmStart's timer writes the chunks while the listener's threads still add them to the same buffer.
     <Test>
     Public Sub LargeFileArrivesWholeWhileTheTimerWritesItsChunks()
-        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "NetworkTests" & System.Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(Folder & "/out")
-        Dim Bytes(9999999) As Byte
-        Call New Random(7).NextBytes(Bytes)
-        IO.File.WriteAllBytes(Folder & "/big.bin", Bytes)
-        DalnenixConfig.DownloadPath = Folder & "/out"
-        SendFileList = {New SendFileType With {.FileName = "big.bin", .FullName = Folder & "/big.bin", .Size = Bytes.Length,
-                                               .State = "SEND", .UserIP = "127.0.0.1", .UserName = "tester", .StartTime = Now}}
-        ServerFile = Listen(7611)
-        Dim Sender As New frmSendFile
-        Try
+        WithFileToSend(10000000, Sub(Sender, Bytes, Received)
             Sender.Show()
             Sender.setList()
             Start.timProcess.Start()
             ' The end frame's message box is answered.
             Answer(Sub()
                        Sender.Button1.PerformClick()
-                       WaitFor(Function() IO.File.Exists(Folder & "/out/big.bin") AndAlso New IO.FileInfo(Folder & "/out/big.bin").Length = Bytes.Length)
+                       WaitFor(Function() IO.File.Exists(Received) AndAlso New IO.FileInfo(Received).Length = Bytes.Length)
                        Start.timProcess.Stop()
                    End Sub, DialogResult.OK)
-            Assert.IsTrue(Bytes.SequenceEqual(IO.File.ReadAllBytes(Folder & "/out/big.bin")))
-        Finally
-            Sender.Close()
-            Release(ServerFile)
-            ServerFile = Nothing
-            SendFileList = {}
-            IO.Directory.Delete(Folder, True)
-        End Try
+            Assert.IsTrue(Bytes.SequenceEqual(IO.File.ReadAllBytes(Received)))
+        End Sub)
     End Sub
 End Class
