@@ -28,7 +28,6 @@ Namespace My
                 ' If the host name cannot be resolved, this throws and no report is sent.
                 Dim ipad As System.Net.IPAddress() = System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList
                 For intLoop As Integer = 0 To (ipad.Length) - 1
-                    My.Application.DoEvents()
                     message2 &= "IP[" & intLoop & "]: " & ipad(intLoop).ToString & vbNewLine
                 Next
 
