@@ -27,6 +27,7 @@ Public Class PanelEx
         ' Wide strokes centre on the path, so inset by half the width: width 4 on a 100-pixel
         ' panel draws x=2, width 96.
         e.Graphics.DrawRectangle(p, 0 + IIf(p.Width > 1, p.Width / 2, 0), 0 + IIf(p.Width > 1, p.Width / 2, 0), Me.Width - p.Width, Me.Height - p.Width)
+        p.Dispose()
         p = Nothing
     End Sub
 
