@@ -29,7 +29,7 @@ Public Class clsWebRead
             sb = New StringBuilder("")
             Dim req As HttpWebRequest = CType(WebRequest.Create(FindURL), HttpWebRequest)
             req.KeepAlive = False
-            Dim resp As HttpWebResponse = CType(req.GetResponse(), HttpWebResponse)
+            Using resp As HttpWebResponse = CType(req.GetResponse(), HttpWebResponse)
 
             ' Note: This is for raw HTML content.  If you are
             ' receiving any XML content, please look at the XmlDocument
@@ -48,6 +48,7 @@ Public Class clsWebRead
             stream.Close()
             sr.Close()
             resp.Close()
+            End Using
 
             RaiseEvent GetString(Me, sb.ToString)
         Catch ex As Exception
