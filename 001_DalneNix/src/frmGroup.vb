@@ -62,14 +62,10 @@ Public Class frmGroup
     End Sub
 
     Public Sub NoteReLoad()
-        Dim ListNode As TreeNode
-        ' Runs the removal sweep twice. Removing a node while its collection is being walked
-        ' shifts the next sibling into the current slot, so the first pass can step over it; the
-        ' second pass picks up what the first left.
-        For i As Integer = 1 To 2
-            For Each ListNode In trvGroup.Nodes
-                DeleteRecursive(ListNode, "Note")
-            Next
+        ' Walks the top level from the last node back. Removing a node shifts only the siblings
+        ' after it, which have already been visited, so none is stepped over.
+        For i As Integer = trvGroup.Nodes.Count - 1 To 0 Step -1
+            DeleteRecursive(trvGroup.Nodes(i), "Note")
         Next
         If chkNoteView.Checked Then
             For ni As Integer = 0 To NoteList.Length - 1
@@ -123,11 +119,8 @@ Public Class frmGroup
     End Sub
 
     Public Sub UserReLoad()
-        Dim ListNode As TreeNode
-        For i As Integer = 1 To 2
-            For Each ListNode In trvGroup.Nodes
-                DeleteRecursive(ListNode, "User")
-            Next
+        For i As Integer = trvGroup.Nodes.Count - 1 To 0 Step -1
+            DeleteRecursive(trvGroup.Nodes(i), "User")
         Next
         If chkUserView.Checked Then
             For i As Integer = 0 To UserList.Length - 1
@@ -142,11 +135,8 @@ Public Class frmGroup
     End Sub
 
     Public Sub ScheduleReLoad()
-        Dim ListNode As TreeNode
-        For i As Integer = 1 To 2
-            For Each ListNode In trvGroup.Nodes
-                DeleteRecursive(ListNode, "Schedule")
-            Next
+        For i As Integer = trvGroup.Nodes.Count - 1 To 0 Step -1
+            DeleteRecursive(trvGroup.Nodes(i), "Schedule")
         Next
         If chkAlramView.Checked Then
             For i As Integer = 0 To ScheduleList.Length - 1
@@ -298,15 +288,15 @@ Public Class frmGroup
     End Sub
 
     ''' <summary>
-    ''' Returns the group that new items go into. A top-level node of any kind yields "", meaning
-    ''' the root. A child item yields its parent's key.
+    ''' Returns the group that new items go into. A selected group yields its own key. A top-level
+    ''' item yields "", meaning the root. A child item yields its parent's key.
     ''' </summary>
     Private Function CreateSelectGroup() As String
         Try
-            If trvGroup.SelectedNode.Level = 0 Then
-                CreateSelectGroup = ""
-            ElseIf trvGroup.SelectedNode.ImageKey = "Group" Then
+            If trvGroup.SelectedNode.ImageKey = "Group" Then
                 CreateSelectGroup = trvGroup.SelectedNode.Name
+            ElseIf trvGroup.SelectedNode.Level = 0 Then
+                CreateSelectGroup = ""
             Else
                 CreateSelectGroup = trvGroup.SelectedNode.Parent.Name
             End If
@@ -544,8 +534,8 @@ Public Class frmGroup
             n.Remove()
         End If
 
-        For Each Me_n As TreeNode In n.Nodes
-            DeleteRecursive(Me_n, DeleteKey)
+        For j As Integer = n.Nodes.Count - 1 To 0 Step -1
+            DeleteRecursive(n.Nodes(j), DeleteKey)
         Next
 
     End Sub
