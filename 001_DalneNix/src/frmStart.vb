@@ -35,7 +35,7 @@ Public Class frmStart
                     cpds = m.GetLParam(GetType(COPYDATASTRUCT))
                     Select Case cpds.dwData
                         Case 0
-                            ReDim bm(cpds.cbData)
+                            ReDim bm(cpds.cbData - 1)
                             Dim objResource As New IntPtr(cpds.lpData)
                             Marshal.Copy(objResource, bm, 0, cpds.cbData)
                             ' Encoding.Default is the system ANSI code page, so senders must pass
