@@ -318,35 +318,66 @@ Public Class frmUser
     ''' failure or exception sets 0.
     ''' </summary>
     Private Sub StateCheckTH()
-        lsvUser.Enabled = False
+        Me.Invoke(New Action(Of Boolean)(AddressOf SetUserListEnabled), False)
         Dim i As Integer = 0
 
-        For i = 0 To UserList.Length - 1
+        For i = 0 To CInt(Me.Invoke(New Func(Of Integer)(AddressOf GetUserCount))) - 1
+            Dim tmpIP As String = CStr(Me.Invoke(New Func(Of Integer, String)(AddressOf GetUserIP), i))
+            If tmpIP Is Nothing Then Exit For
+            Dim tmpState As Integer = 0
             Dim cSocket As New System.Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
 
             Try
 
-                pForm.txtBottomMsg.Text = UserList(i).Name + "[" + UserList(i).IP + "] Ping Testing..."
-                Application.DoEvents()
+                Me.Invoke(New Action(Of Integer)(AddressOf ShowPingMessage), i)
 
                 ' The Boolean ping result becomes the string "True" or "False".
-                Dim sState As String = My.Computer.Network.Ping(UserList(i).IP)
+                Dim sState As String = My.Computer.Network.Ping(tmpIP)
 
 
                 If sState = "True" Then
                     If Not cSocket.Connected Then
-                        cSocket.Connect(UserList(i).IP, 7610)
+                        cSocket.Connect(tmpIP, 7610)
                     End If
                     cSocket.Close()
-                    UserList(i).State = 1
+                    tmpState = 1
                 Else
-                    UserList(i).State = 0
+                    tmpState = 0
                 End If
             Catch ex As Exception
-                UserList(i).State = 0
+                tmpState = 0
+            Finally
+                cSocket.Close()
             End Try
+
+            Me.Invoke(New Action(Of Integer, String, Integer)(AddressOf SetUserState), i, tmpIP, tmpState)
         Next
 
+        Me.Invoke(New MethodInvoker(AddressOf EndStateCheck))
+    End Sub
+
+    Private Sub SetUserListEnabled(ByVal bEnabled As Boolean)
+        lsvUser.Enabled = bEnabled
+    End Sub
+
+    Private Function GetUserCount() As Integer
+        Return UserList.Length
+    End Function
+
+    Private Function GetUserIP(ByVal idx As Integer) As String
+        If idx >= UserList.Length Then Return Nothing
+        Return UserList(idx).IP & ""
+    End Function
+
+    Private Sub ShowPingMessage(ByVal idx As Integer)
+        If idx < UserList.Length Then pForm.txtBottomMsg.Text = UserList(idx).Name + "[" + UserList(idx).IP + "] Ping Testing..."
+    End Sub
+
+    Private Sub SetUserState(ByVal idx As Integer, ByVal sIP As String, ByVal iState As Integer)
+        If idx < UserList.Length AndAlso UserList(idx).IP & "" = sIP Then UserList(idx).State = iState
+    End Sub
+
+    Private Sub EndStateCheck()
         pForm.txtBottomMsg.Text = "Ping Test Ok..."
         lsvUser.Enabled = True
         setSave()
