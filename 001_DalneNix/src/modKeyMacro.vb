@@ -111,9 +111,10 @@ Module modKeyMacro
             MsgBox("매크로 저장이 잘못 되어 있는것 같습니다. 확인하시기 바랍니다.")
         End If
 
-        ' The array is resized to the number of Data entries. With none, the loop never runs and
-        ' KeyMacroList keeps its previous contents.
+        ' The array is resized to the number of Data entries. With none, KeyMacroList is left
+        ' empty.
         Count = xEleList.Count
+        ReDim KeyMacroList(Count - 1)
         For i = 0 To Count - 1
             xNode = xEleList.Item(i)
             ReDim Preserve KeyMacroList(i)
