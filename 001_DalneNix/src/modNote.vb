@@ -196,6 +196,7 @@ Module modNote
         sInfo = sInfo & "Create Date: " & NoteList(nIDX).CreateDate & vbCrLf
         sInfo = sInfo & "Update Date: " & NoteList(nIDX).UpdateDate & vbCrLf
 
+        MyText.Dispose()
         MyText = Nothing
 
         Return sInfo
@@ -243,7 +244,7 @@ Module modNote
 
         End Try
 
-        sZIP = DalnenixConfig.ProgramDataPath & NoteList(nIDX).IDX
+        sZIP = DalnenixConfig.ProgramDataPath & "\" & NoteList(nIDX).IDX
 
         If System.IO.Directory.Exists(sZIP) = True Then
             Try
@@ -586,9 +587,8 @@ Module modNote
 
         Dim nLine As Integer = 0
 
-        ' With no .dat files this loop does not run, and NoteList keeps whatever it held before.
-        ' Otherwise the first ReDim cuts it to one entry and it is rebuilt in the order Dir
-        ' returned the names.
+        ' NoteList is emptied first, then rebuilt in the order Dir returned the names.
+        ReDim NoteList(-1)
         For nLine = 0 To tmpDirView.Length - 1
             ' DoEvents lets other UI events run while NoteList is being rebuilt, so handlers may
             ' see a shortened or partly loaded list.
@@ -615,7 +615,7 @@ Module modNote
 
         ' nIDX is an Integer. It widens to Long but would only narrow to String, so this call
         ' binds to the index overload and does not recurse into this one.
-        NoteFileRead(nIDX)
+        Return NoteFileRead(nIDX)
 
     End Function
 
