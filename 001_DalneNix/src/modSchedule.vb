@@ -289,7 +289,8 @@ Module modSchedule
             If ScheduleList(aIDX).Day <> 0 Then
                 Select Case ScheduleList(aIDX).Type
                     Case 2
-                        TimeCheck = NextDate.Year & "-" & ScheduleList(aIDX).Month & "-" & ScheduleList(aIDX).Day & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute
+                        Dim sYearCheck As String = NextDate.Year & "-" & ScheduleList(aIDX).Month & "-" & ScheduleList(aIDX).Day & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute
+                        If IsDate(sYearCheck) Then TimeCheck = sYearCheck
                         ' If this year's time has already passed, the same moment next year is
                         ' used.
                         If NextDate > TimeCheck Then
@@ -297,7 +298,8 @@ Module modSchedule
                         End If
 
                     Case 3
-                        TimeCheck = NextDate.Year & "-" & NextDate.Month & "-" & ScheduleList(aIDX).Day & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute
+                        Dim sMonthCheck As String = NextDate.Year & "-" & NextDate.Month & "-" & ScheduleList(aIDX).Day & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute
+                        If IsDate(sMonthCheck) Then TimeCheck = sMonthCheck
                         If NextDate > TimeCheck Then
                             NextDate = DateAdd(DateInterval.Month, 1, TimeCheck)
                         End If
