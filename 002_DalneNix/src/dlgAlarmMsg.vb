@@ -81,6 +81,9 @@ Public Class dlgAlarmMsg
             ' Removes the entry by shifting later ones down one slot and shrinking the array.
             ' Me.Close runs afterwards, so FormClosing reads ScheduleList(aIDX) from the shifted
             ' list.
+            If ScheduleList(aIDX).SoundFile <> "" Then
+                mciSendString("close MediaFile ", vbNullString, 0, 0)
+            End If
             For i As Integer = aIDX To ScheduleList.Length - 2
                 ScheduleList(i) = ScheduleList(i + 1)
             Next
@@ -110,8 +113,12 @@ Public Class dlgAlarmMsg
                 ScheduleList(aIDX).ScheduleDate = DateAdd(DateInterval.Day, 1, Now)
             Case Else
                 ' Any text typed into the box that matches no listed choice is read as minutes.
-                ' Non-numeric text makes CInt throw.
-                ScheduleList(aIDX).ScheduleDate = DateAdd(DateInterval.Minute, CInt(cobWaitTime.Text), Now)
+                ' Text that cannot be read as minutes leaves the popup open.
+                Try
+                    ScheduleList(aIDX).ScheduleDate = DateAdd(DateInterval.Minute, CInt(cobWaitTime.Text), Now)
+                Catch ex As Exception
+                    Exit Sub
+                End Try
         End Select
         Me.Close()
     End Sub
