@@ -42,6 +42,7 @@ Public Class dlgGroupSelect
     Private Sub SelectGroup()
         ' pGroup is declared As Object, so this Text assignment is late-bound. The node Name is
         ' the group key and Text is the display name.
+        If trvGroup.SelectedNode Is Nothing Then Exit Sub
         pGroup.Text = trvGroup.SelectedNode.Text
         pGroupKey.Text = trvGroup.SelectedNode.Name
         Me.Close()
@@ -152,6 +153,7 @@ Public Class dlgGroupSelect
 
     Private Sub mnuEdit_Click(sender As Object, e As EventArgs) Handles mnuEdit.Click
         Dim gParent, gParentname As String
+        If trvGroup.SelectedNode Is Nothing Then Exit Sub
 
         If trvGroup.SelectedNode.Level = 0 Then
             gParent = ""
@@ -185,6 +187,7 @@ Public Class dlgGroupSelect
     Private Sub mnuDelete_Click(sender As Object, e As EventArgs) Handles mnuDelete.Click
         '---------------------------------
         Dim AnyNode As TreeNode = trvGroup.SelectedNode
+        If AnyNode Is Nothing Then Exit Sub
 
         If MsgBox("'" & AnyNode.Text & "' " & gtLanguage.Msgbox.DeleteConfirm, MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ' GetNodeCount(True) counts all descendants, so a second confirmation shows how many
