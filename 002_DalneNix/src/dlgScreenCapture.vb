@@ -69,8 +69,9 @@ Public Class dlgScreenCapture
     End Sub
 
     Private Sub inVisibleCapWin_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim rectDraw As New Pen(Color.Black, 1)
-        e.Graphics.DrawRectangle(rectDraw, drawRect)
+        Using rectDraw As New Pen(Color.Black, 1)
+            e.Graphics.DrawRectangle(rectDraw, drawRect)
+        End Using
     End Sub
 
 
