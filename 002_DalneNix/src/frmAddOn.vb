@@ -135,8 +135,8 @@ Public Class frmAddOn
         e.Graphics.DrawLine(EndPen, 0, 0, Width - EndPen.Width, 0)
         e.Graphics.DrawLine(EndPen, 0, 0, 0, Height - EndPen.Width)
 
-        EndPen = Nothing
-        StrPen = Nothing
+        EndPen.Dispose()
+        StrPen.Dispose()
     End Sub
 
     Private Sub labSubject_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles labSubject.DoubleClick
@@ -620,7 +620,7 @@ Public Class frmAddOn
                         ' right edges.
                         Left = NoteList(LoopI)._Form.Left + NoteList(LoopI)._Form.Width
                         SubX = True
-                    ElseIf NoteList(LoopI)._Form.Left + e.X - MoveMouseX <= Me.Left + Me.Width + DalnenixConfig.NoteDockingPoint And NoteList(LoopI)._Form.Left + e.X - MoveMouseX >= Me.Left + Me.Width - DalnenixConfig.NoteDockingPoint And _
+                    ElseIf NoteList(LoopI)._Form.Left - e.X + MoveMouseX <= Me.Left + Me.Width + DalnenixConfig.NoteDockingPoint And NoteList(LoopI)._Form.Left - e.X + MoveMouseX >= Me.Left + Me.Width - DalnenixConfig.NoteDockingPoint And _
                            Me.Top < NoteList(LoopI)._Form.Top + NoteList(LoopI)._Form.Height + DalnenixConfig.NoteDockingPoint And Me.Top + Me.Height > NoteList(LoopI)._Form.Top - DalnenixConfig.NoteDockingPoint Then
                         Left = NoteList(LoopI)._Form.Left - Me.Width
                         SubX = True
@@ -639,7 +639,7 @@ Public Class frmAddOn
                        Me.Left < NoteList(LoopI)._Form.Left + NoteList(LoopI)._Form.Width + DalnenixConfig.NoteDockingPoint And Me.Left + Me.Width > NoteList(LoopI)._Form.Left - DalnenixConfig.NoteDockingPoint Then
                         Top = NoteList(LoopI)._Form.Top + NoteList(LoopI)._Form.Height
                         SubY = True
-                    ElseIf NoteList(LoopI)._Form.Top + e.Y - MoveMouseY <= Me.Top + Me.Height + DalnenixConfig.NoteDockingPoint And NoteList(LoopI)._Form.Top + e.Y - MoveMouseY >= Me.Top + Me.Height - DalnenixConfig.NoteDockingPoint And _
+                    ElseIf NoteList(LoopI)._Form.Top - e.Y + MoveMouseY <= Me.Top + Me.Height + DalnenixConfig.NoteDockingPoint And NoteList(LoopI)._Form.Top - e.Y + MoveMouseY >= Me.Top + Me.Height - DalnenixConfig.NoteDockingPoint And _
                            Me.Left < NoteList(LoopI)._Form.Left + NoteList(LoopI)._Form.Width + DalnenixConfig.NoteDockingPoint And Me.Left + Me.Width > NoteList(LoopI)._Form.Left - DalnenixConfig.NoteDockingPoint Then
                         Top = NoteList(LoopI)._Form.Top - Me.Height
                         SubY = True
@@ -699,24 +699,24 @@ Public Class frmAddOn
         End If
 
         If NoteList(nIDX).State = 1 Then
-            ' At press time a corner is 5 pixels high, while the hover cursor uses 10. A press 5
-            ' to 9 pixels from the top therefore resizes only the side.
-            If e.Y >= 0 And e.Y < 5 And e.X >= 0 And e.X < 10 Then
+            ' Corners arm within the same 10-pixel vertical band over which MouseMove shows the
+            ' corner cursor.
+            If e.Y >= 0 And e.Y < 10 And e.X >= 0 And e.X < 10 Then
                 FormReSizeType = "TopLeft"
                 Me.Cursor = Cursors.SizeNWSE
             End If
 
-            If e.Y >= 0 And e.Y < 5 And e.X >= Me.Width - 10 And e.X <= Me.Width Then
+            If e.Y >= 0 And e.Y < 10 And e.X >= Me.Width - 10 And e.X <= Me.Width Then
                 FormReSizeType = "TopRight"
                 Me.Cursor = Cursors.SizeNESW
             End If
 
-            If e.Y >= Me.Height - 5 And e.Y <= Me.Height And e.X >= 0 And e.X < 10 Then
+            If e.Y >= Me.Height - 10 And e.Y <= Me.Height And e.X >= 0 And e.X < 10 Then
                 FormReSizeType = "BottomLeft"
                 Me.Cursor = Cursors.SizeNESW
             End If
 
-            If e.Y >= Me.Height - 5 And e.Y <= Me.Height And e.X >= Me.Width - 10 And e.X <= Me.Width Then
+            If e.Y >= Me.Height - 10 And e.Y <= Me.Height And e.X >= Me.Width - 10 And e.X <= Me.Width Then
                 FormReSizeType = "BottomRight"
                 Me.Cursor = Cursors.SizeNWSE
             End If
