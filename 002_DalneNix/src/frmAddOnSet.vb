@@ -119,6 +119,7 @@ Public Class frmAddOnSet
 
         txtInformation.Text = strInfo
 
+        rtbContent.Dispose()
         rtbContent = Nothing
     End Sub
 
@@ -143,6 +144,8 @@ Public Class frmAddOnSet
             NoteList(nIDX)._AddOnForm.Text = NoteList(nIDX).Subject
             NoteList(nIDX)._AddOnForm.labSubject.TextAlign = NoteList(nIDX).SubjectAlign
             NoteList(nIDX)._AddOnForm.labSubject.Text = NoteList(nIDX)._AddOnForm.Text
+            NoteList(nIDX)._AddOnForm.labSubject.Font = New Font(NoteList(nIDX).SubjectFont, 12, FontStyle.Regular, GraphicsUnit.World, 0, False)
+            NoteList(nIDX)._AddOnForm.labSubject.ForeColor = NoteList(nIDX).SubjectColor
             NoteList(nIDX)._AddOnForm.OpacityEx = NoteList(nIDX).Opacity
             NoteList(nIDX)._AddOnForm.BackColor = NoteList(nIDX).Color
             If NoteList(nIDX).BackTransparency = True Then
@@ -262,7 +265,7 @@ Public Class frmAddOnSet
     Private Sub cpuSubjectColor_ColorChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cpuSubjectColor.ColorChanged
         If frmLoadOn = True And NoteList(nIDX).State <> AddonState.Closed Then
             Try
-                NoteList(nIDX)._AddOnForm.labSubject.ForeColor = cpuSubjectColor.BackColor
+                NoteList(nIDX)._AddOnForm.labSubject.ForeColor = cpuSubjectColor.Color
             Catch ex As Exception
                 NoteList(nIDX)._AddOnForm.labSubject.ForeColor = NoteList(nIDX).SubjectColor
                 MsgBox(gtLanguage.Msgbox.ColorSelectError, MsgBoxStyle.Exclamation) : Exit Sub
