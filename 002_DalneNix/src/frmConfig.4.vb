@@ -10,7 +10,7 @@ Partial Public Class frmConfig
             End If
         End If
         ' Blend-hides the window over 500 ms.
-        AnimateWindow(Me.Handle.ToInt32, 500, AW_BLEND Or AW_HIDE)
+        If e.Cancel = False Then AnimateWindow(Me.Handle.ToInt32, 500, AW_BLEND Or AW_HIDE)
     End Sub
 
     ''' <summary>
@@ -247,10 +247,10 @@ Partial Public Class frmConfig
             AutoColorBackSet = getAutoColorSet(DalnenixConfig.NoteAutoBackColors)
             AutoColorTextSet = getAutoColorSet(DalnenixConfig.NoteAutoTextColors)
             AutoColorSubjectSet = getAutoColorSet(DalnenixConfig.NoteAutoSubjectColors)
-            ' The three sets are discarded only when the background count differs from both the
-            ' text count and the subject count. Each grid row i below reads index i from all three
+            ' The three sets are discarded when the background count differs from either the
+            ' text count or the subject count. Each grid row i below reads index i from all three
             ' sets.
-            If AutoColorBackSet.Length <> AutoColorTextSet.Length And AutoColorBackSet.Length <> AutoColorSubjectSet.Length Then
+            If AutoColorBackSet.Length <> AutoColorTextSet.Length Or AutoColorBackSet.Length <> AutoColorSubjectSet.Length Then
                 ReDim AutoColorBackSet(-1)
                 ReDim AutoColorTextSet(-1)
                 ReDim AutoColorSubjectSet(-1)
@@ -293,7 +293,7 @@ Partial Public Class frmConfig
             ' Without OSSet, shadow and opacity cannot be changed and the bar is fixed at 100.
             If OSSet = False Then
                 trbOpacity.Value = 100
-                labPes.Text = CStr(trbOpacity.Value) + "%"
+                labPes.Text = CStr(100 - trbOpacity.Value) + "%"
             End If
 
             tabConfig.TabIndex = 0
