@@ -101,10 +101,15 @@ Partial Public Class frmConfig
             DataPathChange = True
         End If
 
-        ' A duplicate-run choice above index 0 needs the message server on. Returning here leaves
-        ' every DalnenixConfig field unchanged.
+        ' A duplicate-run choice above index 0 needs the message server on, and auto colour needs
+        ' a colour row. Returning here leaves every DalnenixConfig field unchanged.
         If cobDuplicateRun.SelectedIndex > 0 And chkReceiveServerRun.Checked = False Then
             MsgBox(gtLanguage.Msgbox.DuplicateRunMessageServerOff, MsgBoxStyle.Information)
+            Exit Sub
+        ElseIf chkNoteAutoColor.Checked And dgvColor.RowCount = 0 Then
+            MsgBox(gtLanguage.Msgbox.AutoColorNotSet, MsgBoxStyle.Information)
+            ' The dialog switches to the tab at index 3 so the user can add a colour row.
+            tabConfig.SelectedIndex = 3
             Exit Sub
         Else
             DalnenixConfig.WindowsUserPathUse = chkWindowsUserPathUse.Checked
@@ -239,14 +244,6 @@ Partial Public Class frmConfig
             DalnenixConfig.BottomMost = chkBottomMost.Checked
             DalnenixConfig.TextFromSubject = chkTextFromSubject.Checked
 
-            ' This check runs after most fields are already assigned in memory. Leaving here skips
-            ' the file saves and the close, so those in-memory values stay without being written.
-            If chkNoteAutoColor.Checked And dgvColor.RowCount = 0 Then
-                MsgBox(gtLanguage.Msgbox.AutoColorNotSet, MsgBoxStyle.Information)
-                ' The dialog switches to the tab at index 3 so the user can add a colour row.
-                tabConfig.SelectedIndex = 3
-                Exit Sub
-            End If
             DalnenixConfig.NoteAutoColor = chkNoteAutoColor.Checked
             DalnenixConfig.NoteAutoBackColors = getAutoColorString(AutoColorBackSet)
             DalnenixConfig.NoteAutoTextColors = getAutoColorString(AutoColorTextSet)
