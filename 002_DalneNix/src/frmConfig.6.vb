@@ -99,7 +99,6 @@ Partial Public Class frmConfig
             Try
                 ImageFilename = OpenFileDialog.FileName
                 picNoteICon.Image = Image.FromFile(ImageFilename)
-                picNoteICon.Image = Image.FromFile(ImageFilename)
 
                 picNoteICon.Visible = True
 
