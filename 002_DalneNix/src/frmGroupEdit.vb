@@ -42,8 +42,8 @@ Public Class frmGroupEdit
                 Dim tNode() As TreeNode = pForm.trvGroup.Nodes.Find(gParent, True)
                 If tNode.Length > 0 Then
                     tNode(0).Nodes.Add(sKey, txtText.Text, "Group", "Group")
+                    tNode(0).Expand()
                 End If
-                tNode(0).Expand()
             End If
 
             Dim tarNode() As TreeNode = pForm.trvGroup.Nodes.Find(sKey, True)
