@@ -466,7 +466,7 @@ Partial Public Class frmNote
                             Top < NoteList(i)._Form.Top + NoteList(i)._Form.Height + nDocking And Top + Height > NoteList(i)._Form.Top - nDocking Then
                             nLeft = NoteList(i)._Form.Left + NoteList(i)._Form.Width
                             nFindDoc1 = True
-                        ElseIf NoteList(i)._Form.Left + e.X - MoveMouseX <= Left + Width + nDocking And NoteList(i)._Form.Left + e.X - MoveMouseX >= Left + Width - nDocking And
+                        ElseIf Left + Width + e.X - MoveMouseX <= NoteList(i)._Form.Left + nDocking And Left + Width + e.X - MoveMouseX >= NoteList(i)._Form.Left - nDocking And
                             Top < NoteList(i)._Form.Top + NoteList(i)._Form.Height + nDocking And Top + Height > NoteList(i)._Form.Top - nDocking Then
                             nLeft = NoteList(i)._Form.Left - Width
                             nFindDoc1 = True
@@ -488,7 +488,7 @@ Partial Public Class frmNote
                             Left < NoteList(i)._Form.Left + NoteList(i)._Form.Width + nDocking And Left + Width > NoteList(i)._Form.Left - nDocking Then
                             nTop = NoteList(i)._Form.Top + NoteList(i)._Form.Height
                             nFindDoc2 = True
-                        ElseIf NoteList(i)._Form.Top + e.Y - MoveMouseY <= Top + Height + nDocking And NoteList(i)._Form.Top + e.Y - MoveMouseY >= Top + Height - nDocking And
+                        ElseIf Top + Height + e.Y - MoveMouseY <= NoteList(i)._Form.Top + nDocking And Top + Height + e.Y - MoveMouseY >= NoteList(i)._Form.Top - nDocking And
                             Left < NoteList(i)._Form.Left + NoteList(i)._Form.Width + nDocking And Left + Width > NoteList(i)._Form.Left - nDocking Then
                             nTop = NoteList(i)._Form.Top - Height
                             nFindDoc2 = True
