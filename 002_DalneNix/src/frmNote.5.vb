@@ -30,22 +30,22 @@ Partial Public Class frmNote
             Me.Cursor = Cursors.SizeNS
         End If
         If NoteList(nIDX).State = 1 Then
-            ' Corners arm only within a 5-pixel vertical band here, while MouseMove shows the
-            ' corner cursor over 10 pixels.
-            If e.Y >= 0 And e.Y < 5 And e.X >= 0 And e.X < 10 Then
+            ' Corners arm within the same 10-pixel vertical band over which MouseMove shows the
+            ' corner cursor.
+            If e.Y >= 0 And e.Y < 10 And e.X >= 0 And e.X < 10 Then
                 FormReSizeType = "TopLeft"
                 Me.Cursor = Cursors.SizeNWSE
             End If
-            If e.Y >= 0 And e.Y < 5 And e.X >= Me.Width - 10 And e.X <= Me.Width Then
+            If e.Y >= 0 And e.Y < 10 And e.X >= Me.Width - 10 And e.X <= Me.Width Then
                 FormReSizeType = "TopRight"
                 Me.Cursor = Cursors.SizeNESW
             End If
 
-            If e.Y >= Me.Height - 5 And e.Y <= Me.Height And e.X >= 0 And e.X < 10 Then
+            If e.Y >= Me.Height - 10 And e.Y <= Me.Height And e.X >= 0 And e.X < 10 Then
                 FormReSizeType = "BottomLeft"
                 Me.Cursor = Cursors.SizeNESW
             End If
-            If e.Y >= Me.Height - 5 And e.Y <= Me.Height And e.X >= Me.Width - 10 And e.X <= Me.Width Then
+            If e.Y >= Me.Height - 10 And e.Y <= Me.Height And e.X >= Me.Width - 10 And e.X <= Me.Width Then
                 FormReSizeType = "BottomRight"
                 Me.Cursor = Cursors.SizeNWSE
             End If
