@@ -50,6 +50,7 @@ Public Class frmNoteList
             Me.txtBottomMsg.Text = ""
         End If
 
+        If lsvNote.SmallImageList IsNot Nothing Then lsvNote.SmallImageList.Dispose()
         lsvNote.SmallImageList = imgListView
 
         ' Removes the two-character "▲ " or "▼ " sort marker from any header before the list is
@@ -85,10 +86,10 @@ Public Class frmNoteList
                     sSearchItem = sSearchItem & NoteList(n).CreateUser
                 End If
 
-                ' The search text filters only when no group is chosen. With a group selected,
-                ' every note in that group is listed whatever the search box holds.
+                ' The search text filters within the chosen group, or across all notes when no
+                ' group is chosen.
                 If (NoteList(n).Group = sGroup Or sGroup = "") And _
-                    ((sGroup <> "") Or (txtSearch.Text = "") Or (InStr(UCase(sSearchItem), UCase(txtSearch.Text)) > 0)) Then
+                    ((txtSearch.Text = "") Or (InStr(UCase(sSearchItem), UCase(txtSearch.Text)) > 0)) Then
 
                     lsvNote.Items.Add(NoteList(n).Subject)
                     If NoteList(n).NoteICon <> "" Then
@@ -365,7 +366,11 @@ Public Class frmNoteList
     Private Sub txtSearch_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Re-filters within the group of the selected tree node.
-            setList(trvGroup.SelectedNode.Name)
+            If trvGroup.SelectedNode Is Nothing Then
+                setList()
+            Else
+                setList(trvGroup.SelectedNode.Name)
+            End If
         End If
     End Sub
 
@@ -440,7 +445,7 @@ Public Class frmNoteList
                     mnuMoveCenter.Visible = False
                     mnuOpenCenter.Visible = True
 
-                Case 1, 2
+                Case 1, 2, 3
                     mnuOpen.Visible = False
                     mnuClose.Visible = True
                     mnuNoteDelete.Visible = True
@@ -455,6 +460,7 @@ Public Class frmNoteList
             mnuNoteDelete.Visible = False
             line1.Visible = False
             mnuMoveCenter.Visible = False
+            mnuOpenCenter.Visible = False
             cmuNoteList.Close()
         End If
     End Sub
