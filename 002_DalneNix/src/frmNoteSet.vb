@@ -13,7 +13,7 @@ Public Class frmNoteSet
     ''' </summary>
     Public frmLoadOn As Boolean = False
 
-    Private Sub frmNoteSet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmNoteSet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If frmClose = False Then btnCancle_Click(sender, e)
     End Sub
 
@@ -144,6 +144,8 @@ Public Class frmNoteSet
             NoteList(nIDX)._NoteForm.Text = NoteList(nIDX).Subject
             NoteList(nIDX)._NoteForm.labSubject.TextAlign = NoteList(nIDX).SubjectAlign
             NoteList(nIDX)._NoteForm.labSubject.Text = NoteList(nIDX)._NoteForm.Text
+            NoteList(nIDX)._NoteForm.labSubject.ForeColor = NoteList(nIDX).SubjectColor
+            NoteList(nIDX)._NoteForm.labSubject.Font = New Font(NoteList(nIDX).SubjectFont, 12, FontStyle.Regular, GraphicsUnit.World, 0, False)
             NoteList(nIDX)._NoteForm.picNoteICon.Image = Text2Bitmap(NoteList(nIDX).NoteICon)
 
             '백그라운드이미지
@@ -173,7 +175,9 @@ Public Class frmNoteSet
             Dim C As Color
 
             If NoteList(nIDX).BackImage <> "" Then
+                Dim OldImage As Image = NoteList(nIDX)._NoteForm.BackgroundImage
                 NoteList(nIDX)._NoteForm.BackgroundImage = Image.FromFile(NoteList(nIDX).BackImage)
+                If OldImage IsNot Nothing Then OldImage.Dispose()
                 NoteList(nIDX)._NoteForm.BackgroundImageLayout = NoteList(nIDX).BackImageLayout
             Else
                 NoteList(nIDX)._NoteForm.BackgroundImage = Nothing
@@ -366,7 +370,7 @@ Public Class frmNoteSet
 
     Private Sub txtSubject_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSubject.TextChanged
         If NoteList(nIDX).State <> Note_State.Close Then
-            NoteList(nIDX)._NoteForm.labSubject.Text = NoteList(nIDX)._NoteForm.Text
+            NoteList(nIDX)._NoteForm.labSubject.Text = txtSubject.Text
         End If
     End Sub
 #End Region
@@ -518,7 +522,7 @@ Public Class frmNoteSet
         If NoteList(nIDX).Password <> "" And NoteList(nIDX).State <> Note_State.Close Then
             NoteList(nIDX)._NoteForm.picPassLock.Visible = True
             NoteList(nIDX)._NoteForm.ToolTip.RemoveAll()
-        Else
+        ElseIf NoteList(nIDX).State <> Note_State.Close Then
             NoteList(nIDX)._NoteForm.picPassLock.Visible = False
         End If
         txtSubject.Focus()
