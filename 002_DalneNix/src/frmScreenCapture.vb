@@ -125,6 +125,7 @@ Public Class frmScreenCapture
         Else
             Dim cap As New ScreenCapture
             Me.picCapture.Image = cap.CaptureScreen(0)
+            Me.cropBitmap = CType(Me.picCapture.Image, Bitmap)
             Me.Visible = True
             Me.Show()
 
@@ -218,6 +219,7 @@ Public Class frmScreenCapture
                 'Generate a random opaque pen color
                 Me.sPenColor = Color.FromArgb(255, CInt(Int(Rnd(1) * 255) + 1), CInt(Int(Rnd(1) * 255) + 1), CInt(Int(Rnd(1) * 255) + 1))
                 ' A new pen is made for each drag so that each rectangle gets its own color.
+                If Me.sPen IsNot Nothing Then Me.sPen.Dispose()
                 Me.sPen = New Pen(Me.sPenColor, sPenSize)
 
                 Me.Cursor = Cursors.Cross
@@ -248,7 +250,9 @@ Public Class frmScreenCapture
                 ' CreateGraphics drawing is not kept. The Refresh above erases the previous
                 ' rectangle before the new one is drawn. Width and height are negative when
                 ' dragging left or up.
-                picCapture.CreateGraphics.DrawRectangle(sPen, cropX, cropY, cropWidth, cropHeight)
+                Using gPic As Graphics = picCapture.CreateGraphics
+                    gPic.DrawRectangle(sPen, cropX, cropY, cropWidth, cropHeight)
+                End Using
             End If
 
         Catch ex As Exception
@@ -296,15 +300,19 @@ Public Class frmScreenCapture
             ' For a 200x100 source, level 3 gives 600x300 and level 1 gives the original size.
             t_pb.Image = CType(Me.cropBitmap, Bitmap)
 
+            Dim old_dest As Bitmap = bm_dest
             bm_source = New Bitmap(t_pb.Image)
             bm_dest = New Bitmap(bm_source.Width * newZoom, bm_source.Height * newZoom)
 
-            Dim gr_dest As Graphics = Graphics.FromImage(bm_dest)
-            ' Only the current level is drawn; i stays 0 here. At level 0 the Bitmap constructor
-            ' throws on a zero size, and the empty Catch leaves the current image on screen.
-            gr_dest.DrawImage(bm_source, 0, 0, bm_dest.Width + i, bm_dest.Height + i)
+            Using gr_dest As Graphics = Graphics.FromImage(bm_dest)
+                ' Only the current level is drawn; i stays 0 here. At level 0 the Bitmap constructor
+                ' throws on a zero size, and the empty Catch leaves the current image on screen.
+                gr_dest.DrawImage(bm_source, 0, 0, bm_dest.Width + i, bm_dest.Height + i)
+            End Using
+            bm_source.Dispose()
 
             picCapture.Image = bm_dest
+            If old_dest IsNot Nothing Then old_dest.Dispose()
             tempCnt = True
 
 
@@ -330,19 +338,33 @@ Public Class frmScreenCapture
                 CInt(Me.cropY), CInt(Me.cropWidth), CInt(Me.cropHeight))
 
             ' The image is redrawn at the PictureBox's size, because the crop coordinates come
-            ' from mouse positions in the box. In Auto or Full view the box is docked and
-            ' stretched, so the crop follows what is shown, not the source pixels.
-            Dim MyBitmap As New Bitmap(Me.picCapture.Image, Me.picCapture.Width, Me.picCapture.Height)
+            ' from mouse positions in the box. In Full view the image is stretched to the docked
+            ' box and in Auto view it is scaled and centred, so the crop follows what is shown,
+            ' not the source pixels.
+            Using MyBitmap As New Bitmap(Me.picCapture.Width, Me.picCapture.Height)
+                Dim shown As New Rectangle(0, 0, Me.picCapture.Width, Me.picCapture.Height)
+                If Me.picCapture.SizeMode = PictureBoxSizeMode.Zoom Then
+                    Dim ratio As Double = Math.Min(Me.picCapture.Width / Me.picCapture.Image.Width, Me.picCapture.Height / Me.picCapture.Image.Height)
+                    shown.Width = CInt(Me.picCapture.Image.Width * ratio)
+                    shown.Height = CInt(Me.picCapture.Image.Height * ratio)
+                    shown.X = (Me.picCapture.Width - shown.Width) \ 2
+                    shown.Y = (Me.picCapture.Height - shown.Height) \ 2
+                End If
+                Using gs As Graphics = Graphics.FromImage(MyBitmap)
+                    gs.DrawImage(Me.picCapture.Image, shown)
+                End Using
 
 
-            Me.cropBitmap = New Bitmap(CInt(Me.cropWidth), CInt(Me.cropHeight))
-            ' Extract the specified rectangle from the original image.
-            Dim g As Graphics = Graphics.FromImage(Me.cropBitmap)
-            g.InterpolationMode = InterpolationMode.HighQualityBicubic
-            g.PixelOffsetMode = PixelOffsetMode.HighQuality
-            g.CompositingQuality = CompositingQuality.HighQuality
-            g.DrawImage(MyBitmap, 0, 0, _
-                MyRectangle, GraphicsUnit.Pixel)
+                Me.cropBitmap = New Bitmap(CInt(Me.cropWidth), CInt(Me.cropHeight))
+                ' Extract the specified rectangle from the original image.
+                Using g As Graphics = Graphics.FromImage(Me.cropBitmap)
+                    g.InterpolationMode = InterpolationMode.HighQualityBicubic
+                    g.PixelOffsetMode = PixelOffsetMode.HighQuality
+                    g.CompositingQuality = CompositingQuality.HighQuality
+                    g.DrawImage(MyBitmap, 0, 0, _
+                        MyRectangle, GraphicsUnit.Pixel)
+                End Using
+            End Using
 
             ' The crop becomes the new zoom source, so later zooms scale the cropped image.
             Me.picCapture.Image = Me.cropBitmap
