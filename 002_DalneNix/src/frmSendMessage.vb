@@ -13,6 +13,7 @@ Public Class frmSendMessage
     Public SendFlag As Boolean = False
 
     Private formKey As String
+    Private lastSentRtf As String = ""
     Private Delegate Sub txtMsgListBack()
 
     Private obFunc As txtMsgListBack
@@ -40,7 +41,8 @@ Public Class frmSendMessage
         ' Fields are joined with NUL: form key, colleague IP, own name, the [MSG] tag, then the
         ' RTF body last.
         Dim tS As String = formKey + vbNullChar + labIP.Text + vbNullChar + DalnenixConfig.UserName + vbNullChar + "[MSG]" + vbNullChar
-        tS = tS + txtMsg.Rtf
+        lastSentRtf = txtMsg.Rtf
+        tS = tS + lastSentRtf
 
         Dim threadSend As New System.Threading.Thread(AddressOf thDalnenixSendMessage)
         SendFlag = True
@@ -128,7 +130,7 @@ Public Class frmSendMessage
             ' form's key, leaving other failures for their own timers.
             If InStr(SendMessageReturn, formKey) > 0 Then
                 txtMsgList.AppendText("- Message send failure!!! :" & vbCrLf, Me.Font, Color.Red, Color.White)
-                txtMsgList.AppendRtf(txtMsg.Rtf)
+                txtMsgList.AppendRtf(lastSentRtf)
                 txtMsgList.ScrollToCaret()
                 SendMessageReturn = ""
             End If
