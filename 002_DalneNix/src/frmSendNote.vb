@@ -210,10 +210,17 @@ Public Class frmSendNote
 
             Catch ex As Exception
                 UserList(i).State = 0
+            Finally
+                oSocket.Close()
             End Try
 
         Next
 
+        ' A dialog closed meanwhile has no window handle, and Invoke needs one.
+        If IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf RefreshUserList))
+    End Sub
+
+    Private Sub RefreshUserList()
         UserListSet(cobViewGroup.Text)
     End Sub
 
