@@ -26,7 +26,7 @@ Module modAddOn
 
             ' The ID joins the current time parts with the list index, so two notes made in the
             ' same millisecond still differ by their index.
-            .IDX = Now.Year & Now.Month & Now.Day & Now.Hour & Now.Minute & Now.Second & Now.Millisecond & nIDX
+            .IDX = Now.ToString("yyyyMMddHHmmssfff") & nIDX
         End With
 
 
@@ -39,8 +39,8 @@ Module modAddOn
         NoteList(nIDX).SubjectBarShow = DalnenixConfig.SubjectBarShow
         NoteList(nIDX).NoteICon = DalnenixConfig.NoteICon
         If DalnenixConfig.NoteAutoColor Then
-            ' With auto colour on, this block assigns colours only when both the back and text
-            ' colour lists are non-empty.
+            ' With auto colour on, this block picks auto colours only when both the back and text
+            ' colour lists are non-empty; otherwise the configured colours are used.
             If DalnenixConfig.NoteAutoBackColors <> "" _
                And DalnenixConfig.NoteAutoTextColors <> "" Then
                 Try
@@ -70,6 +70,9 @@ Module modAddOn
                     NoteList(nIDX).Color = DalnenixConfig.Color
                     NoteList(nIDX).SubjectColor = DalnenixConfig.SubjectColor
                 End Try
+            Else
+                NoteList(nIDX).Color = DalnenixConfig.Color
+                NoteList(nIDX).SubjectColor = DalnenixConfig.SubjectColor
             End If
         Else
             NoteList(nIDX).Color = DalnenixConfig.Color
