@@ -48,6 +48,7 @@ Module modDB
 
     Public Function DBConnectSet(Optional sCnt As Integer = 0) As Boolean
         Try
+            Call DBClose()
             Select Case LCase(gDatabase)
                 Case "ms", "mssql", "ms-sql"
                     ' ReDim without Preserve gives fresh arrays whose elements are all Nothing.
@@ -184,8 +185,8 @@ Module modDB
     End Function
 
     Public Function rsData(sSQL As String, Optional sIDX As Integer = 0) As IO.MemoryStream
-        ' CmdCommand replaces the command in this slot with a new one that has no parameters and
-        ' no transaction. This also applies to any transaction set by BeginTransaction.
+        ' CmdCommand replaces the command in this slot with a new one that has no parameters. A
+        ' pending transaction set by BeginTransaction on this slot's connection is attached to it.
         CmdCommand(sSQL, sIDX)
         Dim DS As New DataSet
 
@@ -529,12 +530,15 @@ Run:
         Select Case LCase(gDatabase)
             Case "ms", "mssql", "ms-sql"
                 MsCmd(sIDX) = New SqlCommand(stQuery, MsConn(sIDX))
+                If MsTrans IsNot Nothing AndAlso MsTrans.Connection Is MsConn(sIDX) Then MsCmd(sIDX).Transaction = MsTrans
 
             Case "oledb"
                 OledbCmd(sIDX) = New OleDbCommand(stQuery, OledbConn(sIDX))
+                If OledbTrans IsNot Nothing AndAlso OledbTrans.Connection Is OledbConn(sIDX) Then OledbCmd(sIDX).Transaction = OledbTrans
 
             Case "odbc"
                 OdbcCmd(sIDX) = New OdbcCommand(stQuery, OdbcConn(sIDX))
+                If OdbcTrans IsNot Nothing AndAlso OdbcTrans.Connection Is OdbcConn(sIDX) Then OdbcCmd(sIDX).Transaction = OdbcTrans
 
         End Select
     End Sub
@@ -544,9 +548,9 @@ Run:
             Select Case LCase(gDatabase)
                 Case "ms", "mssql", "ms-sql"
                     ' The integer is given to the constructor as the provider's own type and is
-                    ' then also assigned to DbType. Size is the full byte count of the array.
+                    ' then also assigned to SqlDbType. Size is the full byte count of the array.
                     MsParameter = New SqlClient.SqlParameter(stStr, DBType)
-                    MsParameter.DbType = DBType
+                    MsParameter.SqlDbType = DBType
                     MsParameter.Value = FileContens
                     MsParameter.Size = FileContens.Length
                     MsCmd(sIDX).Parameters.Add(MsParameter)
@@ -569,7 +573,7 @@ Run:
             End Select
         Catch ex
             ' After a failure the parameter is not added, and the error is only shown to the user.
-            MsgBox(ex, MsgBoxStyle.Exclamation)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub   'Blob 입력
 
