@@ -18,6 +18,7 @@ Module modFunction
         Try
             If sXML <> "" Then xDoc.LoadXml(sXML)
         Catch ex As Exception
+            File.Copy(sFileName, sFileName & ".bak", True)
             File.Delete(sFileName)
         End Try
         Return xDoc
@@ -223,9 +224,9 @@ Module modFunction
             Dim objHTTPWebRequest As Net.HttpWebRequest = CType(Net.HttpWebRequest.Create(findurl), Net.HttpWebRequest)
             objHTTPWebRequest.KeepAlive = False
             System.Windows.Forms.Application.DoEvents()
-            Dim objHTTPWebResponse As Net.HttpWebResponse = CType(objHTTPWebRequest.GetResponse(), Net.HttpWebResponse)
-            Dim objStream As System.IO.Stream = objHTTPWebResponse.GetResponseStream()
-            Dim objStreamReader As New System.IO.StreamReader(objStream, System.Text.Encoding.Default)
+            Using objHTTPWebResponse As Net.HttpWebResponse = CType(objHTTPWebRequest.GetResponse(), Net.HttpWebResponse)
+            Using objStream As System.IO.Stream = objHTTPWebResponse.GetResponseStream()
+            Using objStreamReader As New System.IO.StreamReader(objStream, System.Text.Encoding.Default)
             Dim cbuffer(1024) As Char
             lReadCount = objStreamReader.Read(cbuffer, 0, 1024)
             While lReadCount > 0
@@ -238,6 +239,9 @@ Module modFunction
             objStreamReader.Close()
             objHTTPWebResponse.Close()
             Return sb.ToString
+            End Using
+            End Using
+            End Using
 
         Catch ex As Exception
             Return ""
@@ -567,7 +571,7 @@ Module modFunction
         Dim tmpString As String = ""
         For i As Integer = 0 To bytesFromString.Length - 1
             If bytesFromString(i) < 32 Or bytesFromString(i) > 127 Then
-                outString = "%" & Hex(bytesFromString(i))
+                outString = "%" & Hex(bytesFromString(i)).PadLeft(2, "0"c)
             Else
                 Dim tmpbyte(0) As Byte
                 tmpbyte(0) = bytesFromString(i)
@@ -601,7 +605,7 @@ Module modFunction
                 Return "doc"
             Case "exe", "com"
                 Return "exe"
-            Case "ttl", "fon", "font"
+            Case "ttf", "fon", "font"
                 Return "font"
             Case "htm", "html"
                 Return "html"
@@ -889,8 +893,8 @@ Module modFunction
     Public Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" _
             (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpstrCommand As String, _
             <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpstrReturnString As String, _
-            ByVal uReturnLength As Long, _
-            ByVal hwndback As Long) As Long
+            ByVal uReturnLength As Integer, _
+            ByVal hwndback As Integer) As Integer
 #Region "윈도우 효과"
     Public Declare Function AnimateWindow Lib "user32" (ByVal hwnd As Integer, ByVal dwTime As Integer, ByVal dwFlags As Integer) As Boolean
     Public Const winHide As Integer = &H10000

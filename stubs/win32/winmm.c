@@ -5,8 +5,8 @@
    (open/play/close of the sound effects and alarm files) is accepted and plays nothing. */
 #include <stdint.h>
 
-/* mciSendStringA(command, returnString, returnLength, hwndCallback), VB's Long = 64 bits. */
-int64_t mciSendStringA(const char *lpstrCommand, char *lpstrReturnString, int64_t uReturnLength, int64_t hwndCallback)
+/* mciSendStringA(command, returnString, returnLength, hwndCallback), VB's Integer = 32 bits. */
+int32_t mciSendStringA(const char *lpstrCommand, char *lpstrReturnString, int32_t uReturnLength, int32_t hwndCallback)
 {
     (void)lpstrCommand; (void)lpstrReturnString; (void)uReturnLength; (void)hwndCallback;
     return 0;
