@@ -637,7 +637,7 @@ Module modLanguage
             gtLanguage.ConfigForm.SubjectDoubleClick_Item(1) = FindNodeInnerText(nodList, "SubjectDoubleClick_Item1", "아이콘 모양")
 
             gtLanguage.ConfigForm.labScreenCapture = FindNodeInnerText(nodList, "labScreenCapture", "화면캡처")
-            gtLanguage.ConfigForm.labScreenCaptureType = FindNodeInnerText(nodList, "labScreenCapture", "화면캡처형태")
+            gtLanguage.ConfigForm.labScreenCaptureType = FindNodeInnerText(nodList, "labScreenCaptureType", "화면캡처형태")
 
             ' Three slots. setScreenCaptureMapeing puts 0, 1 and 2 on the rectangular-area,
             ' current-window and full-screen menu items, so the order here must follow that.
