@@ -629,7 +629,7 @@ Module modNote
         End Try
 
         Try
-            Dim dataDic As String = DalnenixConfig.ProgramDataPath & NoteList(nIDX).IDX
+            Dim dataDic As String = DalnenixConfig.ProgramDataPath & "\" & NoteList(nIDX).IDX
             If Directory.Exists(dataDic) Then
                 Try
                     ' Directory.Delete without the recursive flag throws on a non-empty folder.
@@ -1116,9 +1116,9 @@ Module modNote
         Try
             For i As Integer = 0 To modNote.NoteList.Length - 1
                 Application.DoEvents()
-                ' Every state except Close is shown unless AllShow is set. If _Form is Nothing or
-                ' Show fails, a new form is built from the saved file.
-                If Not modNote.NoteList(i).State = 0 Or AllShow Then
+                ' Every state except Close and Delete is shown, and AllShow also shows closed notes. If
+                ' _Form is Nothing or Show fails, a new form is built from the saved file.
+                If (Not modNote.NoteList(i).State = 0 Or AllShow) And Not modNote.NoteList(i).State = modNote.NoteState.Delete Then
                     Try
                         modNote.NoteList(i)._Form.Show()
                     Catch ex As Exception
