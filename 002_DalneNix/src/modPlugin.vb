@@ -30,18 +30,18 @@ Module modPlugin
 		Dim iDir() As String = System.IO.Directory.GetDirectories(DalnenixConfig.ProgramRunPath + "\Plugin\")
 		Dim iCount As Integer
 		For iCount = 0 To iDir.Length - 1
-			ReDim Preserve PluginList(iCount)
+			ReDim Preserve PluginList(PluginList.Length)
 			Try
 				Dim xDoc As New Xml.XmlDocument
 				' With no resolver, Load does not fetch external DTDs or entities named in the
 				' config file.
 				xDoc.XmlResolver = Nothing
 				xDoc.Load(iDir(iCount).ToString + "\Config.XML")
-				PluginList(iCount) = XMLToPluginConfig(xDoc)
-				PluginList(iCount).Path = iDir(iCount).ToString
+				PluginList(PluginList.Length - 1) = XMLToPluginConfig(xDoc)
+				PluginList(PluginList.Length - 1).Path = iDir(iCount).ToString
 
 			Catch Ex As Exception
-				ReDim Preserve PluginList(PluginList.Length - 1)
+				ReDim Preserve PluginList(PluginList.Length - 2)
 			End Try
 		Next
 	End Sub
