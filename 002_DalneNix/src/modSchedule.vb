@@ -275,7 +275,7 @@ Module modSchedule
 				Select Case ScheduleList(aIDX).Type
 					Case 2
 						'연단위
-						xDate2 = CDate(xDate.Year & "-" & ScheduleList(aIDX).Month & "-" & ScheduleList(aIDX).Day & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute)
+						xDate2 = CDate(xDate.Year & "-" & ScheduleList(aIDX).Month & "-" & Math.Min(ScheduleList(aIDX).Day, Date.DaysInMonth(xDate.Year, ScheduleList(aIDX).Month)) & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute)
 						' A candidate equal to now still counts as upcoming.
 						If xDate <= xDate2 Then
 						Else
@@ -285,7 +285,7 @@ Module modSchedule
 						End If
 					Case 3
 						'월단위
-						xDate2 = CDate(xDate.Year & "-" & xDate.Month & "-" & ScheduleList(aIDX).Day & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute)
+						xDate2 = CDate(xDate.Year & "-" & xDate.Month & "-" & Math.Min(ScheduleList(aIDX).Day, Date.DaysInMonth(xDate.Year, xDate.Month)) & " " & ScheduleList(aIDX).Hour & ":" & ScheduleList(aIDX).Minute)
 						If xDate <= xDate2 Then
 						Else
 							xDate = DateAdd(DateInterval.Month, 1, xDate2)
