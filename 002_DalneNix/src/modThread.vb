@@ -134,7 +134,7 @@ Partial Module modThread
     Private Sub threadCtrlKeyDownLoad()
         ' Only one key-check thread is kept: the running one is aborted before the field points at
         ' a new thread.
-        threadKeyChk.abort()
+        If threadKeyChk IsNot Nothing Then threadKeyChk.abort()
         threadKeyChk = New Threading.Thread(AddressOf CtrlKeyDown)
         threadKeyChk.Start()
     End Sub
