@@ -20,12 +20,15 @@ Public Class CDownLoad
         Dim dwSpeed As Double = -1
         Dim Perc As Integer
         Dim nItemCount As Integer = 0
+        Dim ObjRes As WebResponse = Nothing
+        Dim responseStream As Stream = Nothing
+        Dim FileStr As System.IO.FileStream = Nothing
         Try
             Dim ObjReq As WebRequest = WebRequest.Create(DownUrl)
-            Dim ObjRes As WebResponse = ObjReq.GetResponse()
+            ObjRes = ObjReq.GetResponse()
             BytesTotal = ObjRes.ContentLength
-            Dim responseStream As Stream = ObjRes.GetResponseStream()
-            Dim FileStr As New System.IO.FileStream(SavePath, FileMode.Create)
+            responseStream = ObjRes.GetResponseStream()
+            FileStr = New System.IO.FileStream(SavePath, FileMode.Create)
             Do While True
                 st.Start()
                 BytesRead = responseStream.Read(BytesWeb, OFFSET, BUFFERSIZE)
@@ -48,7 +51,7 @@ Public Class CDownLoad
                     ' The stopwatch only runs around each block and keeps adding up until it is
                     ' reset here every fifth block.
                     If nItemCount >= 5 Then
-                        dwSpeed = (BUFFERSIZE * 20) / (st.ElapsedMilliseconds / 1000)
+                        dwSpeed = (BUFFERSIZE * 5) / (st.ElapsedMilliseconds / 1000)
                         st.Reset()
                         nItemCount = 0
                         Try
@@ -72,6 +75,9 @@ Public Class CDownLoad
             Return True
         Catch ex As Exception
             lblTitle.Text = ex.Message
+            If FileStr IsNot Nothing Then FileStr.Close()
+            If responseStream IsNot Nothing Then responseStream.Close()
+            If ObjRes IsNot Nothing Then ObjRes.Close()
             Return False
         End Try
     End Function
