@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports System.Windows.Forms.Design
 
 ''' <summary>
-''' A label that fills a bar behind its text, as wide as Value percent of the painted area.
+''' A label that fills a bar behind its text, as wide as Value percent of the client area.
 ''' </summary>
 Public Class LabelWithBar
     Inherits Label
@@ -18,10 +18,10 @@ Public Class LabelWithBar
     Private mbarHeight As Integer = 0
     Protected Overloads Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim g As Graphics = e.Graphics
-        ' The bar takes this share of the clip width, so 200 pixels at Value 30 gives 60.
+        ' The bar takes this share of the client width, so 200 pixels at Value 30 gives 60.
         Dim dval As Decimal = mVal / 100
         Dim bruch As New SolidBrush(BarColor)
-        Dim rect As Rectangle = e.ClipRectangle
+        Dim rect As Rectangle = Me.ClientRectangle
         rect.Width = rect.Width * dval
         Dim h As Integer = mbarHeight
         ' A BarHeight of 0 means the bar fills the full height.
@@ -31,6 +31,7 @@ Public Class LabelWithBar
         rect.Y = (rect.Height - h) / 2
         rect.Height = h
         g.FillRectangle(bruch, rect)
+        bruch.Dispose()
         ' This runs after the fill so the text is drawn on top of the bar.
         MyBase.OnPaint(e)
     End Sub
@@ -101,7 +102,7 @@ Public Class ToolStripStatusLabelWithBar
         Dim g As Graphics = e.Graphics
         Dim dval As Decimal = mVal / 100
         Dim bruch As New SolidBrush(BarColor)
-        Dim rect As Rectangle = e.ClipRectangle
+        Dim rect As New Rectangle(Point.Empty, Me.Size)
         rect.Width = rect.Width * dval
         Dim h As Integer = mbarHeight
         If h = 0 Then h = rect.Height
@@ -109,6 +110,7 @@ Public Class ToolStripStatusLabelWithBar
         rect.Y = (rect.Height - h) / 2
         rect.Height = h
         g.FillRectangle(bruch, rect)
+        bruch.Dispose()
         MyBase.OnPaint(e)
     End Sub
 
