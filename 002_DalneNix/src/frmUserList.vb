@@ -30,13 +30,10 @@ Public Class frmUserList
     End Sub
 
     Public Sub UserReLoad()
-        Dim node1 As TreeNode
-        ' Nodes are removed while their sibling list is being enumerated, so the sweep runs twice
-        ' to catch user nodes the first pass left behind.
-        For i As Integer = 1 To 2
-            For Each node1 In trvGroup.Nodes
-                DeleteRecursive(node1, "User")
-            Next
+        ' Walks the top level from the last node back. Removing a node shifts only the siblings
+        ' after it, which have already been visited, so none is stepped over.
+        For i As Integer = trvGroup.Nodes.Count - 1 To 0 Step -1
+            DeleteRecursive(trvGroup.Nodes(i), "User")
         Next
         For i As Integer = 0 To UserList.Length - 1
             ' A user goes under the first node whose Name matches its Group key, at any depth.
@@ -86,12 +83,11 @@ Public Class frmUserList
     End Sub
 
 	Private Sub DeleteRecursive(ByVal n As TreeNode, ByVal DeleteKey As String)
-		Dim cnd As TreeNode
 		If n.ImageKey = DeleteKey Then
 			n.Remove()
 		End If
-		For Each cnd In n.Nodes
-			Call DeleteRecursive(cnd, DeleteKey)
+		For j As Integer = n.Nodes.Count - 1 To 0 Step -1
+			Call DeleteRecursive(n.Nodes(j), DeleteKey)
 		Next
 	End Sub
     Public Sub setSave()
