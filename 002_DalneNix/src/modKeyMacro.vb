@@ -86,12 +86,12 @@ Module modKeyMacro
             MsgBox("매크로 저장이 잘못 되어 있는것 같습니다. 확인하시기 바랍니다.")
         End If
         nCount = xNodeList.Count
+        ReDim KeyMacroList(nCount - 1)
 
         For i = 0 To nCount - 1
             xNode = xNodeList.Item(i)
 
-            ' With zero Data nodes the previous list stays unchanged; otherwise entries beyond the
-            ' file's count are dropped.
+            ' The list holds exactly the file's entries; with zero Data nodes it is left empty.
             ReDim Preserve KeyMacroList(i)
             KeyMacroList(i).IDX = FindAttributeText(xNode, "IDX", "")
             KeyMacroList(i).Key = FindAttributeText(xNode, "Key", "")
