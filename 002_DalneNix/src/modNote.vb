@@ -206,8 +206,8 @@ Module modNote
         modNote.NoteList(noteIndex).NoteICon = DalnenixConfig.NoteICon
         '노트색
         If DalnenixConfig.NoteAutoColor Then
-            ' Auto colour needs both back and text lists. If either is empty, no colour is
-            ' assigned in this branch and Color and SubjectColor keep the structure's default.
+            ' Auto colour needs both back and text lists. If either is empty, the configured
+            ' colours are used.
             If DalnenixConfig.NoteAutoBackColors <> "" And DalnenixConfig.NoteAutoTextColors <> "" Then
 
                 Try
@@ -236,6 +236,9 @@ Module modNote
                     modNote.NoteList(noteIndex).Color = DalnenixConfig.Color
                     modNote.NoteList(noteIndex).SubjectColor = DalnenixConfig.SubjectColor
                 End Try
+            Else
+                modNote.NoteList(noteIndex).Color = DalnenixConfig.Color
+                modNote.NoteList(noteIndex).SubjectColor = DalnenixConfig.SubjectColor
             End If
         Else
             modNote.NoteList(noteIndex).Color = DalnenixConfig.Color
