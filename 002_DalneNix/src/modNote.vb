@@ -418,10 +418,9 @@ Module modNote
         Dim noteIndex As Long = modNote.NoteList.Length - 1
         '01.0411#1154
         With modNote.NoteList(noteIndex)
-            ' The key joins date and time parts without padding, so its length varies (minute 5
-            ' adds one digit, minute 15 adds two). The trailing slot index separates notes
-            ' received at the same millisecond into different slots.
-            .IDX = Now.Year & Now.Month & Now.Day & Now.Hour & Now.Minute & Now.Second & Now.Millisecond & noteIndex
+            ' The key joins the zero-padded date and time with the slot index, which separates
+            ' notes received at the same millisecond.
+            .IDX = Now.ToString("yyyyMMddHHmmssfff") & noteIndex
         End With
 
         ' Only the fields below are taken from rNote. Password, attachments, BottomMost, NoteLock,
