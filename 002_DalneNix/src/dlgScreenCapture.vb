@@ -64,6 +64,7 @@ Public Class dlgScreenCapture
                     imgRect.Width & "x" & imgRect.Height & ")")
         Dim idScreenCap As New ScreenCapture
         frmScreenCapture.picCapture.Image = idScreenCap.CaptureScreen(0)
+        frmScreenCapture.cropBitmap = CType(frmScreenCapture.picCapture.Image, Bitmap)
         frmScreenCapture.Visible = True
         frmScreenCapture.Show()
     End Sub

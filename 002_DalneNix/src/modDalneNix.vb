@@ -482,6 +482,7 @@ Module modDalneNix
                     Else
                         Dim sc As ScreenCapture = New ScreenCapture
                         frmScreenCapture.picCapture.Image = sc.CaptureScreen(0)
+                        frmScreenCapture.cropBitmap = CType(frmScreenCapture.picCapture.Image, Bitmap)
                         frmScreenCapture.Visible = True
                         frmScreenCapture.Show()
                     End If
