@@ -5,7 +5,7 @@ using System.ComponentModel;
 
 /// <summary>
 /// Label that fills a bar of BarColor behind its text, its width set by Value as a percentage of
-/// the painted area.
+/// the client area.
 /// </summary>
 public class LabelWithBar : Label
 {
@@ -30,21 +30,22 @@ public class LabelWithBar : Label
         decimal percent = (decimal)(mVal / 100.0);
         sb = new SolidBrush(BarColor);
         
-        Rectangle r = e.ClipRectangle;
+        Rectangle r = ClientRectangle;
         heightToUse = mbarHeight;
 
-        // Scales the clip width; with a 200 pixel clip and Value 40 the bar is 80 pixels wide.
+        // Scales the client width; with a 200 pixel label and Value 40 the bar is 80 pixels wide.
         r.Width = Convert.ToInt32(r.Width * percent);
-        // A BarHeight of 0 means the bar fills the whole clip height.
+        // A BarHeight of 0 means the bar fills the whole client height.
         if (heightToUse == 0)
         {
             heightToUse = r.Height;
         }
-        // Centres the bar vertically; a 20 pixel clip with BarHeight 8 gives Y = 6.
+        // Centres the bar vertically; a 20 pixel label with BarHeight 8 gives Y = 6.
         r.Y = Convert.ToInt32(Math.Round((r.Height - heightToUse) / 2.0));
         r.Height = heightToUse;
         
         grfx.FillRectangle(sb, r);
+        sb.Dispose();
         // The base paint runs after the fill so the text is drawn on top of the bar.
         base.OnPaint(e);
     }

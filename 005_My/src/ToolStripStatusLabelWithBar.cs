@@ -27,19 +27,20 @@ public class ToolStripStatusLabelWithBar : ToolStripStatusLabel
         decimal percent = (decimal)(mVal / 100.0);
         sb = new SolidBrush(BarColor);
 
-        Rectangle r = e.ClipRectangle;
-        // With a 150 pixel clip and Value 50 the bar is 75 pixels wide.
+        Rectangle r = new Rectangle(Point.Empty, Size);
+        // With a 150 pixel label and Value 50 the bar is 75 pixels wide.
         r.Width = Convert.ToInt32(r.Width * percent);
         heightToUse = mbarHeight;
         if (heightToUse == 0)
         {
             heightToUse = r.Height;
         }
-        // Centres the bar; a 22 pixel clip with BarHeight 10 gives Y = 6.
+        // Centres the bar; a 22 pixel label with BarHeight 10 gives Y = 6.
         r.Y = Convert.ToInt32(Math.Round((r.Height - heightToUse) / 2.0));
         r.Height = heightToUse;
         
         grfx.FillRectangle(sb, r);
+        sb.Dispose();
         // Base paint comes last so the text stays visible over the bar.
         base.OnPaint(e);
     }
