@@ -244,6 +244,8 @@ Public Class frmStart
                 End If
             Catch exp As Exception
                 UserList(i).State = 0
+            Finally
+                sock.Close()
             End Try
         Next
         sProcessCommand = "userreload"

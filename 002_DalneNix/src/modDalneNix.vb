@@ -613,8 +613,8 @@ Module modDalneNix
 #End Region
     End Sub
     Public Function DalnenixSendMessage(ByVal sIP As String, ByVal sUserName As String, ByVal sCommand As String, ByVal sMsg As String) As Boolean
+        Dim Server As Socket = Nothing
         Try
-            Dim Server As Socket
             Dim SendStringByte() As Byte = {}
             Server = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             Dim conv As New System.Text.UTF8Encoding
@@ -636,6 +636,8 @@ Module modDalneNix
             Server = Nothing
         Catch ex As Exception
             Return False
+        Finally
+            If Server IsNot Nothing Then Server.Close()
         End Try
         Return True
     End Function
@@ -647,8 +649,8 @@ Module modDalneNix
         tmp1 = tmpObject(2)
         tmp2 = tmpObject(3)
         tmp3 = tmpObject(4)
+        Dim Server As Socket = Nothing
         Try
-            Dim Server As Socket
             Dim SendStringByte() As Byte = {}
             Server = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             Dim conv As New System.Text.UTF8Encoding
@@ -670,6 +672,8 @@ Module modDalneNix
             Server = Nothing
         Catch ex As Exception
             SendMessageReturn = "[" & ObjectUserName & "]" & ex.Message
+        Finally
+            If Server IsNot Nothing Then Server.Close()
         End Try
         Return SendMessageReturn = ""
     End Function
