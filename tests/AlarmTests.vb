@@ -55,6 +55,18 @@ Public Class AlarmTests
         Assert.IsFalse(Due(4, "2024-03-15 09:30", Snoozed:="2024-03-15 09:40:12"))
     End Sub
 
+    ' The next due time of an alarm on a day some months or years lack: a monthly alarm on the 31st waits for a month
+    ' that has one, and a yearly alarm on 29 February for a leap year.
+    <Test>
+    Public Sub AlarmOnADaySomeMonthsLackIsNextDueOnThatDay()
+        ScheduleList = {New ScheduleType With {.Type = 3, .Day = 31, .Hour = 9, .Minute = 30},
+                        New ScheduleType With {.Type = 2, .Month = 2, .Day = 29, .Hour = 9, .Minute = 30}}
+        Dim Monthly As Date = getNextDate(0), Yearly As Date = getNextDate(1)
+        Assert.AreEqual({31, 9, 30}, {Monthly.Day, Monthly.Hour, Monthly.Minute})
+        Assert.AreEqual({2, 29, 9, 30}, {Yearly.Month, Yearly.Day, Yearly.Hour, Yearly.Minute})
+        Assert.That(Monthly, [Is].GreaterThan(Now.AddMinutes(-1)))
+    End Sub
+
     ' A shut-down alarm's dialog counts down on its own timer and then runs its command once (the ShutDown stand-in
     ' beside the tests, found in the current folder); a tick after it that threw would fail the test through DoEvents.
     <Test>

@@ -88,6 +88,10 @@ Public Class NoteTests
         Assert.AreEqual(CInt(modNote.NoteState.Delete), NoteList(0).State)
         Assert.IsFalse(File.Exists(Path.Combine(Dir, "cn1.dat")))
         Assert.IsFalse(File.Exists(Path.Combine(Dir, "cn1.fl1")))
+
+        ' Showing every note again (as after a change of settings) leaves the deleted one out.
+        ShowNoteList()
+        Assert.IsFalse(NoteList(0)._Form IsNot Nothing AndAlso NoteList(0)._Form.Visible)
     End Sub
 
     <Test>

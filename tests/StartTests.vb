@@ -42,6 +42,11 @@ Public Class StartTests
         GroupList = {}
         StartRead()
         Assert.AreEqual({"G1", "G2", "G3"}, GroupList.Select(Function(g) g.Key).ToArray())
+
+        ' A data file that no longer parses is kept as .bak before the start replaces it.
+        File.WriteAllText(Path.Combine(RunPath, "Data", "Group.cnf"), "<broken")
+        StartRead()
+        Assert.AreEqual("<broken", File.ReadAllText(Path.Combine(RunPath, "Data", "Group.cnf.bak")))
     End Sub
 
     <Test>

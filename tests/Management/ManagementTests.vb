@@ -91,6 +91,25 @@ Public Class ManagementTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Each refresh of the group view's notes shows every note once, also four side by side at the
+    ''' top level.
+    ''' </summary>
+    <Test>
+    Public Sub NoteViewRefreshShowsEachNoteOnce()
+        Dim sXml As String = File.ReadAllText(Path.Combine(sDataPath, "CN_OPEN.dat"))
+        For Each sKey As String In {"CN_1", "CN_2", "CN_3", "CN_4"}
+            File.WriteAllText(Path.Combine(sDataPath, sKey & ".dat"), sXml.Replace("CN_OPEN", sKey).Replace("G_OFFICE", ""))
+        Next
+        Using f As New frmGroup
+            f.setList()
+            f.NoteReLoad()
+            For Each sKey As String In {"CN_1", "CN_2", "CN_3", "CN_4", "CN_OPEN"}
+                Assert.AreEqual(1, f.trvGroup.Nodes.Find(sKey, True).Length, sKey)
+            Next
+        End Using
+    End Sub
+
     <Test>
     Public Sub DeletedNoteLosesItsFileAndTurnsDeleted()
         NoteRead()
@@ -101,7 +120,8 @@ Public Class ManagementTests
     End Sub
 
     ''' <summary>
-    ''' The alarm view's next due time: every day at 9:30, and Fridays at 17:00 (Week mask, Day 0).
+    ''' The alarm view's next due time: every day at 9:30, Fridays at 17:00 (Week mask, Day 0), the
+    ''' 31st of a month that has one, and a time not before now for 29 February, which most years lack.
     ''' </summary>
     <Test>
     Public Sub NextDueTimeOfDailyAndWeekdayAlarms()
@@ -114,5 +134,11 @@ Public Class ManagementTests
         Dim weekly As Date = getNextDate(getScheduleIndex("S_WEEKLY"))
         Assert.AreEqual({DayOfWeek.Friday, 17, 0}, {weekly.DayOfWeek, weekly.Hour, weekly.Minute})
         Assert.That(weekly, [Is].GreaterThan(Now.AddMinutes(-1)).And.LessThan(Now.AddDays(7)))
+
+        ScheduleList = {New ScheduleType With {.Type = 3, .Day = 31, .Hour = 9, .Minute = 30},
+                        New ScheduleType With {.Type = 2, .Month = 2, .Day = 29, .Hour = 9, .Minute = 30}}
+        Dim monthly As Date = getNextDate(0)
+        Assert.AreEqual({31, 9, 30}, {monthly.Day, monthly.Hour, monthly.Minute})
+        Assert.That(getNextDate(1), [Is].GreaterThan(Now.AddMinutes(-1)))
     End Sub
 End Class
