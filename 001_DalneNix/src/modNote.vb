@@ -288,8 +288,8 @@ Module modNote
         MyRoot = MyDoc.CreateElement("Note")
         MyNode.AppendChild(MyRoot)
 
-        ' Every field from here on is appended to the DalneNix element itself, as a sibling of the
-        ' empty Note element, not inside it.
+        ' XMLInnerText appends to the last child of the node it is given, so every field from here
+        ' on goes inside the Note element, the last child of DalneNix.
         XMLInnerText(MyNode, MyDoc, "IDX", NoteList(nIDX).IDX)
         XMLInnerText(MyNode, MyDoc, "Group", NoteList(nIDX).Group)
         XMLInnerText(MyNode, MyDoc, "Level", NoteList(nIDX).Level)
