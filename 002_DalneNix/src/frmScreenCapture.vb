@@ -264,7 +264,7 @@ Public Class frmScreenCapture
 
     End Sub
 
-    Private Sub Pic_Sainpad_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picCapture.MouseUp
+    Private Sub picCapture_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picCapture.MouseUp
         Try
 
             Me.Cursor = Cursors.Default

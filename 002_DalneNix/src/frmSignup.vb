@@ -100,12 +100,11 @@ Public Class frmSignup
     End Function
 
     Public Function setSex(ByVal sexN As Boolean) As String
-        Dim tTRUE As Boolean = True
         setSex = "남성"
         If sexN = False Then
             setSex = "여성"
         Else
-            If sexN = tTRUE Then
+            If sexN = True Then
                 setSex = "남성"
             End If
         End If

@@ -509,38 +509,38 @@ Public Class frmStart
             downXMLFile.XmlResolver = Nothing
             downXMLFile.Load(UpdateServer)
             Dim fileEl As XmlElement = downXMLFile.DocumentElement
-            Dim fileekList As XmlNodeList = fileEl.ChildNodes
-            fileekList = fileekList.Item(0).ChildNodes
-            UpdateInfo.ProgramName = FindNodeInnerText(fileekList, "ProgramName", "")
-            UpdateInfo.Create = FindNodeInnerText(fileekList, "Create", "")
-            UpdateInfo.Tel = FindNodeInnerText(fileekList, "Tel", "")
-            UpdateInfo.HP = FindNodeInnerText(fileekList, "HP", "")
-            UpdateInfo.EMail = FindNodeInnerText(fileekList, "EMail", "")
-            UpdateInfo.Update = FindNodeInnerText(fileekList, "Update", "")
-            UpdateInfo.Server = FindNodeInnerText(fileekList, "Server", "")
-            UpdateInfo.ServerPath = FindNodeInnerText(fileekList, "ServerPath", "")
-            UpdateInfo.Server2 = FindNodeInnerText(fileekList, "Server2", "")
-            UpdateInfo.ServerPath2 = FindNodeInnerText(fileekList, "ServerPath2", "")
-            UpdateInfo.RunFile = FindNodeInnerText(fileekList, "RunFile", "")
-            UpdateInfo.FileCompression = getBoolean(FindNodeInnerText(fileekList, "FileCompression", ""))
+            Dim childList As XmlNodeList = fileEl.ChildNodes
+            childList = childList.Item(0).ChildNodes
+            UpdateInfo.ProgramName = FindNodeInnerText(childList, "ProgramName", "")
+            UpdateInfo.Create = FindNodeInnerText(childList, "Create", "")
+            UpdateInfo.Tel = FindNodeInnerText(childList, "Tel", "")
+            UpdateInfo.HP = FindNodeInnerText(childList, "HP", "")
+            UpdateInfo.EMail = FindNodeInnerText(childList, "EMail", "")
+            UpdateInfo.Update = FindNodeInnerText(childList, "Update", "")
+            UpdateInfo.Server = FindNodeInnerText(childList, "Server", "")
+            UpdateInfo.ServerPath = FindNodeInnerText(childList, "ServerPath", "")
+            UpdateInfo.Server2 = FindNodeInnerText(childList, "Server2", "")
+            UpdateInfo.ServerPath2 = FindNodeInnerText(childList, "ServerPath2", "")
+            UpdateInfo.RunFile = FindNodeInnerText(childList, "RunFile", "")
+            UpdateInfo.FileCompression = getBoolean(FindNodeInnerText(childList, "FileCompression", ""))
 
-            fileekList = fileEl.ChildNodes
-            fileekList = fileekList.Item(1).ChildNodes
+            childList = fileEl.ChildNodes
+            childList = childList.Item(1).ChildNodes
 
-            Dim fileekListNode As XmlNode = fileekList.Item(0)
-            Dim Count As Integer = fileekList.Count
+            Dim fileNode As XmlNode = childList.Item(0)
+            Dim Count As Integer = childList.Count
             ReDim UpdateFile(-1)
             Dim UpdateIDX As Integer = 0
             For i = 0 To Count - 1
-                fileekListNode = fileekList.Item(i)
+                fileNode = childList.Item(i)
                 UpdateIDX = UpdateFile.Length
                 ReDim Preserve UpdateFile(UpdateIDX)
-                UpdateFile(UpdateIDX).FileName = FindAttributeText(fileekListNode, "Name", "")
-                UpdateFile(UpdateIDX).Size = getInteger(FindAttributeText(fileekListNode, "Size", ""))
-                UpdateFile(UpdateIDX).Version = FindAttributeText(fileekListNode, "Version", "")
-                UpdateFile(UpdateIDX).CreateDate = FindAttributeText(fileekListNode, "Date", "")
-                UpdateFile(UpdateIDX).ServerPath = FindAttributeText(fileekListNode, "ServerPath", "")
-                UpdateFile(UpdateIDX).InstallPath = FindAttributeText(fileekListNode, "InstallPath", "")
+                UpdateFile(UpdateIDX).FileName = FindAttributeText(fileNode, "Name", "")
+                UpdateFile(UpdateIDX).Size = getInteger(FindAttributeText(fileNode, "Size", ""))
+                UpdateFile(UpdateIDX).Version = FindAttributeText(fileNode, "Version", "")
+                UpdateFile(UpdateIDX).CreateDate = FindAttributeText(fileNode, "Date", "")
+                UpdateFile(UpdateIDX).ServerPath = FindAttributeText(fileNode, "ServerPath", "")
+                UpdateFile(UpdateIDX).InstallPath = FindAttributeText(fileNode, "InstallPath", "")
                 UpdateFile(UpdateIDX).UpdateChk = False
 
 
