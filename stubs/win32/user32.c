@@ -1,5 +1,5 @@
 /* Stand-in for the Windows system library user32.dll, for the client's
-   `Declare ... Lib "user32"` lines (002 modFunction.vb: FindWindowA, SendMessage, AnimateWindow).
+   `Declare ... Lib "user32"` lines (DalneNix/modFunction.vb: FindWindowA, SendMessage, AnimateWindow).
    Mono has no Windows DLLs; built as libuser32.so beside the exes, Mono loads it for "user32".
    Mono's WinForms windows are not Windows windows: no other program's window can be found here,
    so the WM_COPYDATA link between the client and the Management (ProcessSend) needs Windows. */

@@ -1,5 +1,5 @@
 /* Stand-in for the Windows system library winmm.dll, for the client's
-   `Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA"` (002 modFunction.vb,
+   `Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA"` (DalneNix/modFunction.vb,
    also linked into the Management). Mono has no Windows DLLs; built as libwinmm.so beside the
    exes, Mono loads it for "winmm.dll". There is no MCI sound device here: each command
    (open/play/close of the sound effects and alarm files) is accepted and plays nothing. */
