@@ -8,7 +8,7 @@ Imports WindowsHookLib
 
 Module modDalneNix
     Public WithEvents Server As BCServerManager    'Server Receive port=7610
-    Public Receive As ReceiveBufferType
+    <ThreadStatic> Public Receive As ReceiveBufferType
     Structure ReceiveBufferType
         Dim IP As String
         Dim User As String
@@ -34,9 +34,9 @@ Module modDalneNix
     Public OSSet As Boolean = True
     Public SortBoolean As Boolean = False
     Public NoteAutoColorIndex As Integer = -1
-    Public ReceiveData() As Byte = {}
-    Public ReceiveFileData() As Byte = {}
-    Private ReceiveFrom As Object
+    ' Each connection is read on its own thread (BCServer), so each gathers its message or file frame apart.
+    <ThreadStatic> Public ReceiveData() As Byte
+    <ThreadStatic> Public ReceiveFileData() As Byte
     Public NoteAllShow As Boolean = True
     Public NoteAutoHidden As Boolean = False
     Public NoteAutoHiddenList As New ListBox
@@ -553,9 +553,8 @@ Module modDalneNix
         If Data Is Nothing Then Exit Sub
         If Size > Data.Length Then Size = Data.Length
         If Size <= 0 Then Exit Sub
-        ' One connection carries one message: what a closed connection left without its end mark is dropped.
-        If sender IsNot ReceiveFrom Then ReceiveData = {}
-        ReceiveFrom = sender
+        ' One connection carries one message: what a closed connection left without its end mark goes with its thread.
+        If ReceiveData Is Nothing Then ReceiveData = {}
         Dim ReceiveDataLenth As Long = ReceiveData.Length
         ReDim Preserve ReceiveData(ReceiveDataLenth + (Size - 1))
         Dim Idx As Long

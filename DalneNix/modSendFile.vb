@@ -30,8 +30,7 @@ Module modSendFile
 
     Public WithEvents ServerFile As BCServerManager
     Dim _FileName As String
-    Dim ReceiveFileFrom As Object
-    Public FileReceive As ReceiveInfoType
+    <ThreadStatic> Public FileReceive As ReceiveInfoType
     Public FileReceiveBuffer As ArrayList = ArrayList.Synchronized(New ArrayList)
 
     Public Sub ServerFile_ReceiveData(ByVal sender As Object, ByVal SendIP As String, ByVal Data() As Byte, ByVal Size As Integer) Handles ServerFile.OnReceiveData
@@ -40,9 +39,8 @@ Module modSendFile
         Dim uEncode As New System.Text.UTF8Encoding
         Dim SendBuffer() As Byte
 
-        ' One connection carries one frame: what a closed connection left without its end mark is dropped.
-        If sender IsNot ReceiveFileFrom Then ReDim ReceiveFileData(-1)
-        ReceiveFileFrom = sender
+        ' One connection carries one frame: what a closed connection left without its end mark goes with its thread.
+        If ReceiveFileData Is Nothing Then ReDim ReceiveFileData(-1)
         n = ReceiveFileData.Length
         ReDim Preserve ReceiveFileData(n + Size - 1)
         For i = 0 To Size - 1

@@ -129,6 +129,45 @@ Public Class NetworkTests
         End Try
     End Sub
 
+    ' A peer's message or file frame still coming in while another peer's arrives: each arrives whole.
+    <Test>
+    Public Sub FramesOfTwoPeersAtOnceArriveWhole()
+        Server = Listen(7610)
+        ServerFile = Listen(7611)
+        Dim Sender As New frmSendFile
+        Try
+            Dim Message() As Byte = CompressionStringToByte("[MSG]" & Chr(1) & "tester" & Chr(1) & "first")
+            Message = setByteAdd(Message, {2, 69, 3})
+            Dim Frame() As Byte = Sender.getSendByte(10, "SAVE")
+            For Each Part In {Sender.getSendByte(100, "a.bin"), Sender.getSendByte(10, "0"), Sender.getSendByte(10, "3"), New Byte() {7, 8, 9}, Sender.getSendByte(10, "[#E.N.D!#]")}
+                Frame = setByteAdd(Frame, Part)
+            Next
+            For Each Item In {New With {.Port = 7610, .Bytes = Message}, New With {.Port = 7611, .Bytes = Frame}}
+                Using First As New TcpClient("127.0.0.1", Item.Port)
+                    First.GetStream.Write(Item.Bytes, 0, 20)
+                    Threading.Thread.Sleep(300)
+                    Using Second As New TcpClient("127.0.0.1", Item.Port)
+                        Second.GetStream.Write(Item.Bytes, 0, Item.Bytes.Length)
+                    End Using
+                    Threading.Thread.Sleep(300)
+                    First.GetStream.Write(Item.Bytes, 20, Item.Bytes.Length - 20)
+                End Using
+            Next
+            Assert.IsTrue(WaitFor(Function() ReceiveBuffer.Count = 2 AndAlso FileReceiveBuffer.Count = 2))
+            Assert.AreEqual({"first", "first"}, ReceiveBuffer.Cast(Of ReceiveBufferType).Select(Function(r) r.Data).ToArray())
+            For Each Got As ReceiveInfoType In FileReceiveBuffer
+                Assert.AreEqual({"SAVE", "a.bin", "3"}, {Got.Command, Got.FileName, CStr(Got.TotelSize)})
+                CollectionAssert.AreEqual({7, 8, 9}, Got.Data)
+            Next
+        Finally
+            Sender.Dispose()
+            Release(Server)
+            Server = Nothing
+            Release(ServerFile)
+            ServerFile = Nothing
+        End Try
+    End Sub
+
     <Test>
     Public Sub CheckIsAnsweredWithCheckOnToTheAskingIP()
         Server = Listen(7610)
