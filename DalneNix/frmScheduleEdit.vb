@@ -329,28 +329,6 @@ Public Class frmScheduleEdit
             Exit Sub
         End If
 
-        ' sIDX -1 means a new alarm. The array grows by one and sIDX becomes the new last index,
-        ' so the code below writes the new record.
-        If sIDX = -1 Then ' 새로운 Record
-            sIDX = ScheduleList.Length
-            ReDim Preserve ScheduleList(sIDX)
-            With ScheduleList(sIDX)
-                ' The ID joins the current time parts and the new index as plain numbers, with no
-                ' padding.
-                .IDX = "S" & Year(Now) & Month(Now) & Now.Day & Hour(Now) & Minute(Now) & Second(Now) & Now.Millisecond & sIDX
-            End With
-            ScheduleList(sIDX).CreateUser = DalnenixConfig.UserName
-            ScheduleList(sIDX).CreateDate = Now
-        Else ' 기존 Record
-            ScheduleList(sIDX).UpdateDate = Now
-        End If
-
-        ScheduleList(sIDX).Subject = txtSubject.Text
-        ScheduleList(sIDX).Text = txtText.Text
-        ' Group is saved from the hidden read-only txtGroupKey. txtGroup only shows the name
-        ' returned by getGroupName.
-        ScheduleList(sIDX).Group = txtGroupKey.Text
-
         If Trim(cobScheduleYear.Text) = "" Or Trim(cobScheduleMonth.Text) = "" Or Trim(cobScheduleDay.Text) = "" Or Trim(cobScheduleHour.Text) = "" Or Trim(cobScheduleMinute.Text) = "" Then
             MsgBox(gtLanguage.Msgbox.AlramNotInput, MsgBoxStyle.Exclamation)
             Exit Sub
@@ -377,6 +355,44 @@ Public Class frmScheduleEdit
             strWeek = strWeek & labWeek(iIDX).Tag
         Next iIDX
 
+        ' 날짜와 요일을 지정하지 않았을 경우에는 메모를 사용할수 없다
+        If cobScheduleType.SelectedIndex <> 0 And _
+        cobScheduleType.SelectedIndex <> 5 And _
+        cobScheduleDay.SelectedIndex = 0 And _
+        strWeek = "0000000" Then
+            MsgBox(gtLanguage.Msgbox.WeekInputError, MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        ' The run-file command (index 1) needs a file path unless the alarm type is 0.
+        If cobScheduleType.SelectedIndex <> 0 And _
+             cobScheduleCommand.SelectedIndex = 1 And _
+             txtRunFile.Text = "" Then
+            MsgBox(gtLanguage.Msgbox.RunNotFileInput, MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        ' sIDX -1 means a new alarm. The array grows by one and sIDX becomes the new last index,
+        ' so the code below writes the new record.
+        If sIDX = -1 Then ' 새로운 Record
+            sIDX = ScheduleList.Length
+            ReDim Preserve ScheduleList(sIDX)
+            With ScheduleList(sIDX)
+                ' The ID joins the current time parts and the new index as plain numbers, with no
+                ' padding.
+                .IDX = "S" & Year(Now) & Month(Now) & Now.Day & Hour(Now) & Minute(Now) & Second(Now) & Now.Millisecond & sIDX
+            End With
+            ScheduleList(sIDX).CreateUser = DalnenixConfig.UserName
+            ScheduleList(sIDX).CreateDate = Now
+        Else ' 기존 Record
+            ScheduleList(sIDX).UpdateDate = Now
+        End If
+
+        ScheduleList(sIDX).Subject = txtSubject.Text
+        ScheduleList(sIDX).Text = txtText.Text
+        ' Group is saved from the hidden read-only txtGroupKey. txtGroup only shows the name
+        ' returned by getGroupName.
+        ScheduleList(sIDX).Group = txtGroupKey.Text
+
         If _
         ScheduleList(sIDX).Type <> cobScheduleType.SelectedIndex Or _
         ScheduleList(sIDX).Year <> cobScheduleYear.Text Or _
@@ -395,30 +411,13 @@ Public Class frmScheduleEdit
         ' index 1 to 31 is that day of the month, because item i was added as day i.
         ScheduleList(sIDX).Day = cobScheduleDay.SelectedIndex
 
-        ' 날짜와 요일을 지정하지 않았을 경우에는 메모를 사용할수 없다
-        If cobScheduleType.SelectedIndex <> 0 And _
-        cobScheduleType.SelectedIndex <> 5 And _
-        cobScheduleDay.SelectedIndex = 0 And _
-        strWeek = "0000000" Then
-            MsgBox(gtLanguage.Msgbox.WeekInputError, MsgBoxStyle.Information)
-            Exit Sub
-        Else
-            ScheduleList(sIDX).Week = strWeek
-        End If
+        ScheduleList(sIDX).Week = strWeek
         ScheduleList(sIDX).Hour = cobScheduleHour.Text
         ScheduleList(sIDX).Minute = cobScheduleMinute.Text
 
         ScheduleList(sIDX).SoundFile = txtSoundFile.Text
 
-        ' The run-file command (index 1) needs a file path unless the alarm type is 0.
-        If cobScheduleType.SelectedIndex <> 0 And _
-             cobScheduleCommand.SelectedIndex = 1 And _
-             txtRunFile.Text = "" Then
-            MsgBox(gtLanguage.Msgbox.RunNotFileInput, MsgBoxStyle.Information)
-            Exit Sub
-        Else
-            ScheduleList(sIDX).RunFile = txtRunFile.Text
-        End If
+        ScheduleList(sIDX).RunFile = txtRunFile.Text
         ScheduleList(sIDX).Command = cobScheduleCommand.SelectedIndex
         ' Links the alarm to the note this dialog was opened for, through that note's IDX.
         ScheduleList(sIDX).NoteIDX = NoteList(pNote.nIDX).IDX

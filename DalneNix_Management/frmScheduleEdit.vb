@@ -290,9 +290,8 @@ Public Class frmScheduleEdit
 
  
     ''' <summary>
-    ''' A new entry is appended to ScheduleList before any check runs. If a later check exits, the
-    ''' entry stays in the list with only some fields written, and sIDX now points at it, so a
-    ''' second OK fills that slot instead of appending again.
+    ''' Every check runs before anything is written, so input that a check rejects leaves
+    ''' ScheduleList as it was: no new entry and no half-changed one.
     ''' </summary>
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         '입력체크
@@ -301,28 +300,6 @@ Public Class frmScheduleEdit
             txtSubject.Focus()
             Exit Sub
         End If
-
-        ' 리스트에 등록하기
-        If sIDX = -1 Then
-            ' With n entries, ReDim Preserve to upper bound n gives n+1 elements, and the new one
-            ' sits at index n.
-            sIDX = ScheduleList.Length
-            ReDim Preserve ScheduleList(sIDX)
-            ' The parts are not zero-padded. For example, month 1 and day 12 give the same "112"
-            ' as month 11 and day 2. The trailing index separates entries made in the same
-            ' millisecond.
-            ScheduleList(sIDX).IDX = "S" & Now.Year & Now.Month & Now.Day & Now.Hour & Now.Minute & Now.Second & Now.Millisecond & sIDX    ' IDX
-            ScheduleList(sIDX).CreateUser = DalnenixConfig.UserName                                                   ' 작성자
-            ScheduleList(sIDX).CreateDate = Now     ' 작성일시
-        Else
-            ScheduleList(sIDX).UpdateDate = Now                                                                 ' 수정일시
-        End If
-        ' Subject, text and group are written before the timing checks below, so they stay changed
-        ' even when one of those checks rejects the input.
-        ScheduleList(sIDX).Subject = txtSubject.Text                                                            ' 일정제목
-        ScheduleList(sIDX).Text = txtText.Text                                                        ' 일정내용
-        ' The hidden key box, not the visible group name, is what is stored.
-        ScheduleList(sIDX).Group = txtGroupKey.Text                                                     ' 그룹 Tag 정보
 
         If Trim(cobScheduleYear.Text) = "" Or _
            Trim(cobScheduleMonth.Text) = "" Or _
@@ -351,6 +328,38 @@ Public Class frmScheduleEdit
         For i As Integer = 0 To 6
             Weeks &= labWeek(i).Tag
         Next
+        ' This applies to every type except none (0) and hourly (5), whenever the day field is the
+        ' weekday option and no weekday is marked.
+        If cobScheduleType.SelectedIndex <> 0 And cobScheduleType.SelectedIndex <> 5 And cobScheduleDay.SelectedIndex = 0 And Weeks = "0000000" Then
+            MsgBox(gtLanguage.Msgbox.WeekInputError, MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        ' A run file is required only when an alarm type is set and the command is 1 (run).
+        If cobScheduleType.SelectedIndex <> 0 And cobScheduleCommand.SelectedIndex = 1 And txtRunFile.Text = "" Then
+            MsgBox(gtLanguage.Msgbox.RunNotFileInput, MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        ' 리스트에 등록하기
+        If sIDX = -1 Then
+            ' With n entries, ReDim Preserve to upper bound n gives n+1 elements, and the new one
+            ' sits at index n.
+            sIDX = ScheduleList.Length
+            ReDim Preserve ScheduleList(sIDX)
+            ' The parts are not zero-padded. For example, month 1 and day 12 give the same "112"
+            ' as month 11 and day 2. The trailing index separates entries made in the same
+            ' millisecond.
+            ScheduleList(sIDX).IDX = "S" & Now.Year & Now.Month & Now.Day & Now.Hour & Now.Minute & Now.Second & Now.Millisecond & sIDX    ' IDX
+            ScheduleList(sIDX).CreateUser = DalnenixConfig.UserName                                                   ' 작성자
+            ScheduleList(sIDX).CreateDate = Now     ' 작성일시
+        Else
+            ScheduleList(sIDX).UpdateDate = Now                                                                 ' 수정일시
+        End If
+        ScheduleList(sIDX).Subject = txtSubject.Text                                                            ' 일정제목
+        ScheduleList(sIDX).Text = txtText.Text                                                        ' 일정내용
+        ' The hidden key box, not the visible group name, is what is stored.
+        ScheduleList(sIDX).Group = txtGroupKey.Text                                                     ' 그룹 Tag 정보
+
         ' 최종 날짜 체크
         If ScheduleList(sIDX).Type <> cobScheduleType.SelectedIndex Or _
             ScheduleList(sIDX).Year <> cobScheduleYear.Text Or _
@@ -369,23 +378,11 @@ Public Class frmScheduleEdit
         ' 1 to 31 are day numbers, so index 0 means weekday mode and the index equals the day. A
         ' typed text that matches no item gives -1.
         ScheduleList(sIDX).Day = cobScheduleDay.SelectedIndex       ' 일
-        ' Type, year, month and day are already written when this check exits. It applies to every
-        ' type except none (0) and hourly (5), whenever the day field is the weekday option and no
-        ' weekday is marked.
-        If cobScheduleType.SelectedIndex <> 0 And cobScheduleType.SelectedIndex <> 5 And cobScheduleDay.SelectedIndex = 0 And Weeks = "0000000" Then
-            MsgBox(gtLanguage.Msgbox.WeekInputError, MsgBoxStyle.Information)
-            Exit Sub
-        End If
         ScheduleList(sIDX).Week = Weeks                             ' 요일별
         ScheduleList(sIDX).Hour = cobScheduleHour.Text              ' 시간
         ScheduleList(sIDX).Minute = cobScheduleMinute.Text          ' 분
 
         ScheduleList(sIDX).SoundFile = txtSoundFile.Text            ' 음악파일 full path file name
-        ' A run file is required only when an alarm type is set and the command is 1 (run).
-        If cobScheduleType.SelectedIndex <> 0 And cobScheduleCommand.SelectedIndex = 1 And txtRunFile.Text = "" Then
-            MsgBox(gtLanguage.Msgbox.RunNotFileInput, MsgBoxStyle.Information)
-            Exit Sub
-        End If
         ScheduleList(sIDX).RunFile = txtRunFile.Text                ' 실행파일 full path file name
         ScheduleList(sIDX).Command = cobScheduleCommand.SelectedIndex  ' 수행명령
 

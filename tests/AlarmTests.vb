@@ -67,6 +67,32 @@ Public Class AlarmTests
         Assert.That(Monthly, [Is].GreaterThan(Now.AddMinutes(-1)))
     End Sub
 
+    ' OK on an alarm whose day is the weekday option with no weekday marked is refused: neither a new alarm nor the
+    ' changes to an existing one are kept, so the dialog's cancel leaves the list as it was.
+    <Test>
+    Public Sub RefusedAlarmEditLeavesTheListAsItWas()
+        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
+        setLanguage("Korean.xml")
+        ScheduleList = {New ScheduleType With {.Subject = "Old", .Type = 1, .Year = 2030, .Month = 3, .Week = "0010000", .Hour = 9, .Minute = 30}}
+        Using Note As New frmNote
+            For Each Index In {0, -1}
+                Using Dialog As New frmScheduleEdit
+                    Dialog.pNote = Note
+                    Dialog.sIDX = Index
+                    Dialog.Show()
+                    Dialog.txtSubject.Text = "New"
+                    Dialog.cobScheduleDay.SelectedIndex = 0
+                    For Each Day In Dialog.labWeek
+                        Day.Tag = "0"
+                    Next
+                    Assert.AreEqual(gtLanguage.Msgbox.WeekInputError, Answer(Sub() Dialog.btnOk.PerformClick(), DialogResult.OK))
+                    Dialog.btnCancle.PerformClick()
+                End Using
+                Assert.AreEqual({"Old", "0010000"}, {ScheduleList.Single.Subject, ScheduleList(0).Week})
+            Next
+        End Using
+    End Sub
+
     ' A shut-down alarm's dialog counts down on its own timer and then runs its command once (the ShutDown stand-in
     ' beside the tests, found in the current folder); a tick after it that threw would fail the test through DoEvents.
     <Test>

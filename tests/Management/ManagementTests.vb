@@ -120,6 +120,40 @@ Public Class ManagementTests
     End Sub
 
     ''' <summary>
+    ''' OK on a new alarm with the time left empty, or on one with no weekday marked in weekday
+    ''' mode, is refused: the cancel after it leaves Schedule.cnf as it was.
+    ''' </summary>
+    <Test>
+    Public Sub RefusedAlarmEditLeavesTheListAsItWas()
+        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
+        setLanguage("Korean.xml")
+        ScheduleFileRead()
+        For Each nIndex As Integer In {-1, getScheduleIndex("S_DAILY")}
+            Using d As New frmScheduleEdit
+                d.sIDX = nIndex
+                d.Show()
+                d.txtSubject.Text = "Changed"
+                If nIndex = -1 Then
+                    d.cobScheduleHour.Text = ""
+                Else
+                    d.cobScheduleDay.SelectedIndex = 0
+                    For Each l As Label In d.labWeek
+                        l.Tag = "0"
+                    Next
+                End If
+                Answer(Sub() d.btnOk.PerformClick(), DialogResult.OK)
+                d.btnCancle.PerformClick()
+                Assert.AreEqual(nIndex, d.sIDX)
+            End Using
+            ScheduleFileSave()
+            ReDim ScheduleList(-1)
+            ScheduleFileRead()
+            Assert.AreEqual(2, ScheduleList.Length)
+            Assert.AreEqual(-1, Array.FindIndex(ScheduleList, Function(s) s.Subject = "Changed"))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The alarm view's next due time: every day at 9:30, Fridays at 17:00 (Week mask, Day 0), the
     ''' 31st of a month that has one, and a time not before now for 29 February, which most years lack.
     ''' </summary>
