@@ -246,9 +246,8 @@ Partial Public Class frmNote
                 Case 1
                     txtText.SaveFile(SaveFileDialog.FileName)
                 Case 2
-                    ' The third argument is append = True. Saving to an existing file adds to its
-                    ' end instead of replacing it.
-                    My.Computer.FileSystem.WriteAllText(SaveFileDialog.FileName, txtText.Text, True)
+                    ' The third argument is append = False: an existing file is replaced.
+                    My.Computer.FileSystem.WriteAllText(SaveFileDialog.FileName, txtText.Text, False)
             End Select
         Catch e1 As Exception
             MsgBox(e1.Message, vbExclamation)

@@ -94,6 +94,33 @@ Public Class NoteTests
         Assert.IsFalse(NoteList(0)._Form IsNot Nothing AndAlso NoteList(0)._Form.Visible)
     End Sub
 
+    ' Saved as text (the dialog's second filter) over the file it was saved to before: the file holds the text once.
+    <Test>
+    Public Sub NoteSavedAsTextOverItsFileHoldsItsTextOnce()
+        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
+        setLanguage("Korean.xml")
+        SaveNote(modNote.NoteState.Normal)
+        NoteShow(0)
+        Dim Form As frmNote = NoteList(0)._NoteForm
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               ' The newest window: the save dialog, or its question whether to overwrite the file.
+                               Dim f As Windows.Forms.Form = Windows.Forms.Application.OpenForms(Windows.Forms.Application.OpenForms.Count - 1)
+                               If f.GetType.Name = "MessageBoxForm" Then f.DialogResult = Windows.Forms.DialogResult.OK
+                               If f.GetType.Name = "DialogForm" Then f.BeginInvoke(New Action(AddressOf f.AcceptButton.PerformClick))
+                           End Sub
+        t.Start()
+        Try
+            Form.SaveFileDialog.InitialDirectory = Dir
+            Form.SaveFileDialog.FilterIndex = 2
+            Form.mnuNoteFileSave.PerformClick()
+            Form.mnuNoteFileSave.PerformClick()
+        Finally
+            t.Dispose()
+        End Try
+        Assert.AreEqual("plain bold", File.ReadAllText(Path.Combine(Dir, "note.txt")))
+    End Sub
+
     <Test>
     Public Sub ReadOnlyNoteOpensForViewingAndTheMenuMakesItEditableAgain()
         SaveNote(modNote.NoteState.Normal, True)
