@@ -165,6 +165,8 @@ Public Class frmUserList
                 UserList(I) = UserList(I + 1)
             Next
             ReDim Preserve UserList(UserList.Length - 2)
+            ' The deleted user's index now names the next user: nothing stays selected.
+            SelectUserIDX = -1
             Me.UserChange = True
             Me.setSave()
             Me.setList()

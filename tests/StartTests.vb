@@ -49,6 +49,25 @@ Public Class StartTests
         Assert.AreEqual("<broken", File.ReadAllText(Path.Combine(RunPath, "Data", "Group.cnf.bak")))
     End Sub
 
+    ' The user list's Delete removes the selected user from User.cnf; pressed again with nothing newly selected, it
+    ' deletes no one else.
+    <Test>
+    Public Sub UserListDeletesTheSelectedUserOnlyAndSavesIt()
+        setLanguage()
+        StartRead()
+        UserList = {New modUser.UserType With {.IDX = "U1", .Name = "Kim", .Group = ""},
+                    New modUser.UserType With {.IDX = "U2", .Name = "Lee", .Group = "G1"}}
+        Using List As New frmUserList
+            List.Show()
+            List.trvGroup.SelectedNode = List.trvGroup.Nodes.Find("U1", True)(0)
+            StringAssert.Contains("Kim", Answer(Sub() List.btnDelete.PerformClick(), DialogResult.Yes))
+            Answer(Sub() List.btnDelete.PerformClick(), DialogResult.Yes)
+        End Using
+        UserList = {}
+        UserFileRead()
+        Assert.AreEqual({"U2"}, UserList.Select(Function(u) u.IDX).ToArray())
+    End Sub
+
     <Test>
     Public Sub SavedNoteLoadsAgain()
         Directory.CreateDirectory(Path.Combine(RunPath, "Data"))
