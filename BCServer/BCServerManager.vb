@@ -74,6 +74,10 @@ Public Class BCServerManager
 
             Return True
         Catch Ex As Exception
+            ' The port is taken, for one: the socket is released and a later start may try again.
+            RaiseEvent OnError(Me, "StartManager; " & Ex.Message)
+            If m_Listen IsNot Nothing Then m_Listen.Close()
+            m_OnService = False
             Return False
         End Try
     End Function
@@ -96,6 +100,8 @@ Public Class BCServerManager
 
             Return True
         Catch Ex As Exception
+            RaiseEvent OnUDPError(Me, "UDPStartManager; " & Ex.Message)
+            m_OnUDPService = False
             Return False
         End Try
 
@@ -172,8 +178,13 @@ Public Class BCServerManager
         While m_OnUDPService
             Dim LoopWait As Boolean = True
             ' Receive blocks until a datagram arrives and overwrites m_UDPGroupEP with the
-            ' sender's endpoint. The stop flag is only checked after each datagram.
-            Dim ByteData As Byte() = m_UDPListen.Receive(m_UDPGroupEP)
+            ' sender's endpoint. UDPStopManager closes the client, which ends a waiting Receive.
+            Dim ByteData As Byte()
+            Try
+                ByteData = m_UDPListen.Receive(m_UDPGroupEP)
+            Catch Ex As Exception
+                Exit While
+            End Try
             If ByteData.Length > 0 Then
                 ' UDP data is reported with the literal "UDP" in place of a sender address.
                 RaiseEvent OnReceiveData(Me, "UDP", ByteData, ByteData.Length)
@@ -207,6 +218,7 @@ Public Class BCServerManager
                 Return False
             End If
             m_OnUDPService = False
+            m_UDPListen.Close()
         Catch Ex As Exception
             m_OnUDPService = False
             Return False

@@ -52,4 +52,33 @@ Public Class BCServerTests
             Manager.StopManager()
         End Try
     End Sub
+
+    ' A start on a port another program holds fails and says why, and a start once the port is free listens; a stopped
+    ' UDP service takes no more datagrams and starts again.
+    <Test>
+    Public Sub StartAfterAFailedStartOrAStopListensAgain()
+        Dim Port As Integer = FreePort()
+        Dim Manager As New BCServerManager(Port)
+        Dim Errors As New List(Of String)
+        AddHandler Manager.OnError, Sub(s, Message) Errors.Add(Message)
+        Dim Other As New TcpListener(IPAddress.Any, Port)
+        Other.Start()
+        Assert.IsFalse(Manager.StartManager())
+        Assert.IsNotEmpty(Errors)
+        Other.Stop()
+        Assert.IsTrue(Manager.StartManager())
+        Manager.StopManager()
+
+        Dim Datagrams As Integer = 0
+        AddHandler Manager.OnReceiveData, Sub(s, IP, Data, Size) Datagrams += 1
+        Assert.IsTrue(Manager.UDPStartManager())
+        Assert.IsTrue(Manager.UDPStopManager())
+        Using Client As New UdpClient
+            Client.Send({1}, 1, "127.0.0.1", Port)
+        End Using
+        Threading.Thread.Sleep(300)
+        Assert.AreEqual(0, Datagrams)
+        Assert.IsTrue(Manager.UDPStartManager())
+        Manager.UDPStopManager()
+    End Sub
 End Class
