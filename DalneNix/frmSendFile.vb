@@ -79,6 +79,8 @@ Public Class frmSendFile
         End While
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' One sending thread at a time: a second click while it runs starts no other.
+        If _SendTh IsNot Nothing AndAlso _SendTh.IsAlive Then Exit Sub
         _SendDataFlag = True
         _SendTh = New Thread(AddressOf SendFile)
         _SendTh.Start()

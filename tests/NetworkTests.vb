@@ -246,6 +246,8 @@ Public Class NetworkTests
             End Using
             Sender.Show()
             Sender.setList()
+            ' Clicked twice: still each chunk goes once.
+            Sender.Button1.PerformClick()
             Sender.Button1.PerformClick()
             Dim Frames As New List(Of ReceiveInfoType)
             ' The end frame is taken out before frmStart's timer sees it (there it is a message box).
