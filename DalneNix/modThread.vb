@@ -12,6 +12,7 @@ Partial Module modThread
 #Region "Thread Start -=-=-=-=-"
     Public threadBroadCall As System.Threading.Thread
     Public threadKeyChk As System.Threading.Thread
+    Public threadKeyUpChk As System.Threading.Thread
     Public thRead As System.Threading.Thread
     ''' <summary>
     ''' Runs the socket, form, user and server loaders in this order.
@@ -142,9 +143,10 @@ Partial Module modThread
 
 
     Private Sub threadCtrlKeyUpLoad()
-        threadKeyChk.abort()
-        threadKeyChk = New Threading.Thread(AddressOf CtrlKeyUp)
-        threadKeyChk.Start()
+        ' The key-up check keeps its own thread, so the key-down one just started runs on beside it.
+        If threadKeyUpChk IsNot Nothing Then threadKeyUpChk.abort()
+        threadKeyUpChk = New Threading.Thread(AddressOf CtrlKeyUp)
+        threadKeyUpChk.Start()
     End Sub
 
 
