@@ -136,8 +136,9 @@ Module modDalneNix
             SqlConnectString = "Server=memo-db.example:81;uid=<db-user>;pwd=<db-password>;Database=DalneNix"
             If DBConnect("mssql", ConnectCount) = False Then
                 SqlConnectString = "Server=memo-db.example:1021;uid=<db-user>;pwd=<db-password>;Database=DalneNix"
+                Return DBConnect("mssql", ConnectCount)
             Else
-                Return False
+                Return True
             End If
         End If
         Return True
