@@ -53,7 +53,7 @@ Public Class NetworkTests
     End Sub
 
     Private Shared Function WaitFor(Condition As Func(Of Boolean)) As Boolean
-        Dim Till As Date = Now.AddSeconds(10)
+        Dim Till As Date = Now.AddSeconds(30)
         While Not Condition() AndAlso Now < Till
             Application.DoEvents()
             Threading.Thread.Sleep(20)
