@@ -165,11 +165,12 @@ Public Class frmUserList
                 UserList(I) = UserList(I + 1)
             Next
             ReDim Preserve UserList(UserList.Length - 2)
-            ' The deleted user's index now names the next user: nothing stays selected.
-            SelectUserIDX = -1
             Me.UserChange = True
             Me.setSave()
             Me.setList()
+            ' The deleted user's index, or one the tree picked while it was rebuilt, names another
+            ' user now: nothing stays selected.
+            SelectUserIDX = -1
         End If
     End Sub
 

@@ -56,7 +56,7 @@ Public Class StartTests
         setLanguage()
         StartRead()
         UserList = {New modUser.UserType With {.IDX = "U1", .Name = "Kim", .Group = ""},
-                    New modUser.UserType With {.IDX = "U2", .Name = "Lee", .Group = "G1"}}
+                    New modUser.UserType With {.IDX = "U2", .Name = "Lee", .Group = ""}}
         Using List As New frmUserList
             List.Show()
             List.trvGroup.SelectedNode = List.trvGroup.Nodes.Find("U1", True)(0)
