@@ -449,7 +449,7 @@ Partial Public Class frmNote
         rtn = frmScheduleEdit.ShowDialog()
         If rtn = Windows.Forms.DialogResult.OK Then
             setScheduleSave()
-        ElseIf rtn = Windows.Forms.DialogResult.Cancel Then
+        ElseIf rtn = Windows.Forms.DialogResult.Abort Then
             If MsgBox("[ " & ScheduleList(idx).Subject & " ] " & vbCrLf & vbCrLf & gtLanguage.Msgbox.DeleteConfirm, vbQuestion + vbYesNo) = vbNo Then Exit Sub
             ' ReDim Preserve to -1 leaves an empty array. In the other case, later entries shift
             ' down one place and the last one is dropped. For example, with 3 entries and idx 0,

@@ -770,7 +770,7 @@ Public Class frmScheduleEdit
 
     Private Sub btnCancle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancle.Click
         ' The caller tells the outcomes apart by DialogResult: OK is saved, No is cancel, and
-        ' Cancel is delete.
+        ' Abort is delete.
         Me.DialogResult = Windows.Forms.DialogResult.No
         Me.Close()
     End Sub
@@ -788,9 +788,9 @@ Public Class frmScheduleEdit
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        ' Delete is reported as Cancel, which is also the result a modal form gets when it is
-        ' closed from its title bar.
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        ' Delete is reported as Abort, apart from the Cancel a modal form gets when it is closed
+        ' from its title bar.
+        Me.DialogResult = Windows.Forms.DialogResult.Abort
         Me.Close()
     End Sub
 End Class

@@ -121,6 +121,43 @@ Public Class NoteTests
         Assert.AreEqual("plain bold", File.ReadAllText(Path.Combine(Dir, "note.txt")))
     End Sub
 
+    ' The note's alarm opened from its menu: its dialog closed from the title bar keeps the alarm and asks nothing; its
+    ' delete button, once confirmed, removes it.
+    <Test>
+    Public Sub AlarmDialogClosedFromItsTitleBarKeepsTheAlarmAndItsDeleteRemovesIt()
+        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
+        setLanguage("Korean.xml")
+        SaveNote(modNote.NoteState.Normal)
+        NoteShow(0)
+        Dim Form As frmNote = NoteList(0)._NoteForm
+        Dim SavedSchedules() As ScheduleType = ScheduleList
+        ScheduleList = {New ScheduleType With {.IDX = "s1", .NoteIDX = "cn1", .Subject = "alarm", .Type = 1, .Year = 2030, .Month = 3, .Day = 1, .Hour = 9, .Minute = 30}}
+        Try
+            Form.setScheduleSave()
+            For Each Deletes In {False, True}
+                Dim t As New Windows.Forms.Timer With {.Interval = 200}
+                AddHandler t.Tick, Sub()
+                                       Dim d As frmScheduleEdit = Windows.Forms.Application.OpenForms.OfType(Of frmScheduleEdit).FirstOrDefault
+                                       If d Is Nothing OrElse Not d.Visible Then Exit Sub
+                                       t.Stop()
+                                       If Deletes Then d.btnDelete.PerformClick() Else d.Close()
+                                   End Sub
+                t.Start()
+                Dim Asked As String = Answer(Sub() Form.mnuSchedule.DropDownItems(0).PerformClick(), DialogResult.Yes)
+                t.Dispose()
+                If Deletes Then
+                    StringAssert.Contains(gtLanguage.Msgbox.DeleteConfirm, Asked)
+                    Assert.IsEmpty(ScheduleList)
+                Else
+                    Assert.IsNull(Asked, "closed from the title bar")
+                    Assert.AreEqual("alarm", ScheduleList.Single.Subject)
+                End If
+            Next
+        Finally
+            ScheduleList = SavedSchedules
+        End Try
+    End Sub
+
     <Test>
     Public Sub ReadOnlyNoteOpensForViewingAndTheMenuMakesItEditableAgain()
         SaveNote(modNote.NoteState.Normal, True)
