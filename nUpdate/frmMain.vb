@@ -124,9 +124,15 @@ Public Class frmMain
         Dim m_Doc As New Xml.XmlDocument
         Dim readerSettings As New Xml.XmlReaderSettings
         readerSettings.DtdProcessing = Xml.DtdProcessing.Ignore
-        Using reader As Xml.XmlReader = Xml.XmlReader.Create(rUpdateConfigUrl, readerSettings)
-            m_Doc.Load(reader)
-        End Using
+        Try
+            Using reader As Xml.XmlReader = Xml.XmlReader.Create(rUpdateConfigUrl, readerSettings)
+                m_Doc.Load(reader)
+            End Using
+        Catch ex As Exception
+            ' No network, no manifest or not XML: said here, and the window waits for its End button.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
         Dim oRoot As Xml.XmlElement = m_Doc.DocumentElement
         Dim oNodes As Xml.XmlNodeList
         Dim oNode As Xml.XmlNode

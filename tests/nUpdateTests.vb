@@ -75,6 +75,22 @@ Public Class nUpdateTests
         End Using
     End Sub
 
+    ' A manifest that can't be read, missing or not XML, is reported in a message and nothing more is done: the window
+    ' waits for its End button.
+    <Test>
+    Public Sub UnreadableManifestIsReportedAndNothingMoreIsDone()
+        For Each Manifest In {Nothing, "<html><body>Not Found"}
+            If Manifest IsNot Nothing Then File.WriteAllText(Path.Combine(Server, "update.xml"), Manifest)
+            Dim f As frmMain = Nothing
+            Assert.IsNotNull(Answer(Sub() f = NewUpdater(), DialogResult.OK))
+            Using f
+                Invoke(f, "TimStart_Tick", Nothing, EventArgs.Empty)
+                Assert.AreEqual(0, f.lsvFile.Items.Count)
+                Assert.IsFalse(f.btnNext.Visible)
+            End Using
+        Next
+    End Sub
+
     ' Without a Version a file is fetched when its length less one differs from Size or it was written before Date;
     ' a missing file is always fetched.
     <Test>
