@@ -53,8 +53,8 @@ Public Class BCServerTests
         End Try
     End Sub
 
-    ' A start on a port another program holds fails and says why, and a start once the port is free listens; a stopped
-    ' UDP service takes no more datagrams and starts again.
+    ' A start on a port another program holds fails and says why, and a start once the port is free listens, over TCP
+    ' and UDP; a stopped UDP service takes no more datagrams and starts again.
     <Test>
     Public Sub StartAfterAFailedStartOrAStopListensAgain()
         Dim Port As Integer = FreePort()
@@ -71,6 +71,15 @@ Public Class BCServerTests
 
         Dim Datagrams As Integer = 0
         AddHandler Manager.OnReceiveData, Sub(s, IP, Data, Size) Datagrams += 1
+        AddHandler Manager.OnUDPError, Sub(s, Message) Errors.Add(Message)
+        Errors.Clear()
+        Dim Taken As New Socket(AddressFamily.InterNetwork, SocketType.Dgram, ProtocolType.Udp)
+        ' Mono marks each socket reusable, which lets a second UDP socket share the port: this one is not.
+        Taken.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, False)
+        Taken.Bind(New IPEndPoint(IPAddress.Any, Port))
+        Assert.IsFalse(Manager.UDPStartManager())
+        Assert.IsNotEmpty(Errors)
+        Taken.Close()
         Assert.IsTrue(Manager.UDPStartManager())
         Assert.IsTrue(Manager.UDPStopManager())
         Using Client As New UdpClient
