@@ -39,6 +39,15 @@ Public Class NoteTests
         NoteReads(False)
     End Sub
 
+    ' SaveNote's note, saved open and shown, with the Korean language that its menus and questions read.
+    Private Function ShowNoteInKorean() As frmNote
+        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
+        setLanguage("Korean.xml")
+        SaveNote(modNote.NoteState.Normal)
+        NoteShow(0)
+        Return NoteList(0)._NoteForm
+    End Function
+
     ' The note as its file holds it now (saves run on threads).
     Private Shared Function Saved(Condition As Func(Of modNote.NoteType, Boolean)) As Boolean
         Dim Till As Date = Now.AddSeconds(5)
@@ -97,11 +106,7 @@ Public Class NoteTests
     ' Saved as text (the dialog's second filter) over the file it was saved to before: the file holds the text once.
     <Test>
     Public Sub NoteSavedAsTextOverItsFileHoldsItsTextOnce()
-        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
-        setLanguage("Korean.xml")
-        SaveNote(modNote.NoteState.Normal)
-        NoteShow(0)
-        Dim Form As frmNote = NoteList(0)._NoteForm
+        Dim Form As frmNote = ShowNoteInKorean()
         Dim t As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                ' The newest window: the save dialog, or its question whether to overwrite the file.
@@ -125,11 +130,7 @@ Public Class NoteTests
     ' delete button, once confirmed, removes it.
     <Test>
     Public Sub AlarmDialogClosedFromItsTitleBarKeepsTheAlarmAndItsDeleteRemovesIt()
-        DalnenixConfig.ProgramLanguagePath = Path.Combine(TestContext.CurrentContext.TestDirectory, "Language")
-        setLanguage("Korean.xml")
-        SaveNote(modNote.NoteState.Normal)
-        NoteShow(0)
-        Dim Form As frmNote = NoteList(0)._NoteForm
+        Dim Form As frmNote = ShowNoteInKorean()
         Dim SavedSchedules() As ScheduleType = ScheduleList
         ScheduleList = {New ScheduleType With {.IDX = "s1", .NoteIDX = "cn1", .Subject = "alarm", .Type = 1, .Year = 2030, .Month = 3, .Day = 1, .Hour = 9, .Minute = 30}}
         Try
